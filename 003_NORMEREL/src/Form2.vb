@@ -1,0 +1,24 @@
+Public Class Form2
+    ''' <summary>
+    ''' Runs on every click, overwriting the user's current choices.
+    ''' </summary>
+    Private Sub TabPage3_Click(sender As Object, e As EventArgs) Handles TabPage3.Click
+        ' Indices point into the designer item lists (larg 2 is "400"); reordering those lists
+        ' changes these defaults.
+        larg.SelectedIndex = 2
+        aba.SelectedIndex = 0
+        chapa.SelectedIndex = 1
+        tipoaba.SelectedIndex = 0
+        acab.SelectedIndex = 2
+        tampas.SelectedIndex = 0
+        montagem.SelectedIndex = 0
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        TabControl1.TabIndex = 2
+    End Sub
+End Class

@@ -1,0 +1,485 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class leitolarg2
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(leitolarg2))
+        Me.PictureBox2 = New System.Windows.Forms.PictureBox()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.raio = New System.Windows.Forms.ComboBox()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.montagem = New System.Windows.Forms.ComboBox()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.tipoaba = New System.Windows.Forms.ComboBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.aba = New System.Windows.Forms.ComboBox()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.acab = New System.Windows.Forms.ComboBox()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.larg2 = New System.Windows.Forms.ComboBox()
+        Me.chapa = New System.Windows.Forms.ComboBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.larg = New System.Windows.Forms.ComboBox()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.tpleito = New System.Windows.Forms.ComboBox()
+        Me.ListBox1 = New System.Windows.Forms.ListBox()
+        Me.compara6 = New System.Windows.Forms.ComboBox()
+        Me.compara5 = New System.Windows.Forms.ComboBox()
+        Me.compara4 = New System.Windows.Forms.ComboBox()
+        Me.compara3 = New System.Windows.Forms.ComboBox()
+        Me.compara2 = New System.Windows.Forms.ComboBox()
+        Me.compara1 = New System.Windows.Forms.ComboBox()
+        Me.compara = New System.Windows.Forms.ComboBox()
+        Me.compara7 = New System.Windows.Forms.ComboBox()
+        Me.compara8 = New System.Windows.Forms.ComboBox()
+        Me.Descr = New System.Windows.Forms.Label()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'PictureBox2
+        '
+        Me.PictureBox2.Image = CType(resources.GetObject("PictureBox2.Image"), System.Drawing.Image)
+        Me.PictureBox2.Location = New System.Drawing.Point(217, 316)
+        Me.PictureBox2.Name = "PictureBox2"
+        Me.PictureBox2.Size = New System.Drawing.Size(116, 34)
+        Me.PictureBox2.TabIndex = 108
+        Me.PictureBox2.TabStop = False
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.BackColor = System.Drawing.Color.Transparent
+        Me.Label9.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label9.ForeColor = System.Drawing.Color.Black
+        Me.Label9.Location = New System.Drawing.Point(259, 406)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(34, 16)
+        Me.Label9.TabIndex = 107
+        Me.Label9.Text = "Raio"
+        '
+        'raio
+        '
+        Me.raio.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.raio.FormattingEnabled = True
+        Me.raio.Location = New System.Drawing.Point(298, 403)
+        Me.raio.Name = "raio"
+        Me.raio.Size = New System.Drawing.Size(83, 24)
+        Me.raio.TabIndex = 106
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.BackColor = System.Drawing.Color.Transparent
+        Me.Label8.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label8.ForeColor = System.Drawing.Color.Black
+        Me.Label8.Location = New System.Drawing.Point(16, 406)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(69, 16)
+        Me.Label8.TabIndex = 105
+        Me.Label8.Text = "Montagem"
+        '
+        'montagem
+        '
+        Me.montagem.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.montagem.FormattingEnabled = True
+        Me.montagem.Items.AddRange(New Object() {"Soldado", "Cravado"})
+        Me.montagem.Location = New System.Drawing.Point(110, 403)
+        Me.montagem.Name = "montagem"
+        Me.montagem.Size = New System.Drawing.Size(83, 24)
+        Me.montagem.TabIndex = 104
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.BackColor = System.Drawing.Color.Transparent
+        Me.Label7.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label7.ForeColor = System.Drawing.Color.Black
+        Me.Label7.Location = New System.Drawing.Point(16, 325)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(76, 16)
+        Me.Label7.TabIndex = 103
+        Me.Label7.Text = "Tipo de Aba"
+        '
+        'tipoaba
+        '
+        Me.tipoaba.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tipoaba.FormattingEnabled = True
+        Me.tipoaba.Items.AddRange(New Object() {"Externa", "Interna"})
+        Me.tipoaba.Location = New System.Drawing.Point(110, 322)
+        Me.tipoaba.Name = "tipoaba"
+        Me.tipoaba.Size = New System.Drawing.Size(83, 24)
+        Me.tipoaba.TabIndex = 102
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.BackColor = System.Drawing.Color.Transparent
+        Me.Label1.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.Black
+        Me.Label1.Location = New System.Drawing.Point(228, 198)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(86, 16)
+        Me.Label1.TabIndex = 101
+        Me.Label1.Text = "Altura da Aba"
+        '
+        'aba
+        '
+        Me.aba.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.aba.FormattingEnabled = True
+        Me.aba.Location = New System.Drawing.Point(319, 195)
+        Me.aba.Name = "aba"
+        Me.aba.Size = New System.Drawing.Size(83, 24)
+        Me.aba.TabIndex = 100
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.BackColor = System.Drawing.Color.Transparent
+        Me.Label6.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label6.ForeColor = System.Drawing.Color.Black
+        Me.Label6.Location = New System.Drawing.Point(108, 452)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(195, 16)
+        Me.Label6.TabIndex = 99
+        Me.Label6.Text = "OBS: Dimensões em Milímetros"
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.BackColor = System.Drawing.Color.Transparent
+        Me.Label5.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label5.ForeColor = System.Drawing.Color.Black
+        Me.Label5.Location = New System.Drawing.Point(16, 367)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(81, 16)
+        Me.Label5.TabIndex = 98
+        Me.Label5.Text = "Acabamento"
+        '
+        'acab
+        '
+        Me.acab.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.acab.FormattingEnabled = True
+        Me.acab.Items.AddRange(New Object() {"PZ - Pré-Zincado à fogo", "GE - Galvanizado Eletrolítico", "GF - Galvanizado à fogo", "PT - Pintura Eletrostática à pó", "AI - Aço Inox", "AL - Alumínio"})
+        Me.acab.Location = New System.Drawing.Point(110, 364)
+        Me.acab.Name = "acab"
+        Me.acab.Size = New System.Drawing.Size(269, 24)
+        Me.acab.TabIndex = 97
+        Me.acab.Text = "GE - Galvanizado Eletrolitico"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.BackColor = System.Drawing.Color.Transparent
+        Me.Label4.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label4.ForeColor = System.Drawing.Color.Black
+        Me.Label4.Location = New System.Drawing.Point(16, 242)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(120, 16)
+        Me.Label4.TabIndex = 96
+        Me.Label4.Text = "Largura Secundária"
+        '
+        'larg2
+        '
+        Me.larg2.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.larg2.FormattingEnabled = True
+        Me.larg2.Items.AddRange(New Object() {"200", "300", "400", "500", "600", "700", "800", "900", "1000", "1200"})
+        Me.larg2.Location = New System.Drawing.Point(139, 239)
+        Me.larg2.Name = "larg2"
+        Me.larg2.Size = New System.Drawing.Size(83, 24)
+        Me.larg2.TabIndex = 95
+        '
+        'chapa
+        '
+        Me.chapa.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chapa.FormattingEnabled = True
+        Me.chapa.Location = New System.Drawing.Point(319, 239)
+        Me.chapa.Name = "chapa"
+        Me.chapa.Size = New System.Drawing.Size(83, 24)
+        Me.chapa.TabIndex = 94
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.BackColor = System.Drawing.Color.Transparent
+        Me.Label3.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.ForeColor = System.Drawing.Color.Black
+        Me.Label3.Location = New System.Drawing.Point(267, 242)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(45, 16)
+        Me.Label3.TabIndex = 93
+        Me.Label3.Text = "Chapa"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.BackColor = System.Drawing.Color.Transparent
+        Me.Label2.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.ForeColor = System.Drawing.Color.Black
+        Me.Label2.Location = New System.Drawing.Point(16, 198)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(105, 16)
+        Me.Label2.TabIndex = 92
+        Me.Label2.Text = "Largura Principal"
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(168, 478)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(75, 23)
+        Me.Button1.TabIndex = 90
+        Me.Button1.Text = "OK"
+        Me.Button1.UseVisualStyleBackColor = True
+        '
+        'larg
+        '
+        Me.larg.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.larg.FormattingEnabled = True
+        Me.larg.Items.AddRange(New Object() {"200", "300", "400", "500", "600", "700", "800", "900", "1000", "1200"})
+        Me.larg.Location = New System.Drawing.Point(139, 195)
+        Me.larg.Name = "larg"
+        Me.larg.Size = New System.Drawing.Size(83, 24)
+        Me.larg.TabIndex = 89
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PictureBox1.Location = New System.Drawing.Point(114, 6)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(180, 145)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox1.TabIndex = 88
+        Me.PictureBox1.TabStop = False
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.BackColor = System.Drawing.Color.Transparent
+        Me.Label10.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label10.ForeColor = System.Drawing.Color.Black
+        Me.Label10.Location = New System.Drawing.Point(16, 284)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(82, 16)
+        Me.Label10.TabIndex = 110
+        Me.Label10.Text = "Tipo de Leito"
+        '
+        'tpleito
+        '
+        Me.tpleito.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tpleito.FormattingEnabled = True
+        Me.tpleito.Location = New System.Drawing.Point(110, 281)
+        Me.tpleito.Name = "tpleito"
+        Me.tpleito.Size = New System.Drawing.Size(83, 24)
+        Me.tpleito.TabIndex = 109
+        '
+        'ListBox1
+        '
+        Me.ListBox1.FormattingEnabled = True
+        Me.ListBox1.Location = New System.Drawing.Point(38, 169)
+        Me.ListBox1.Name = "ListBox1"
+        Me.ListBox1.Size = New System.Drawing.Size(36, 17)
+        Me.ListBox1.TabIndex = 111
+        Me.ListBox1.Visible = False
+        '
+        'compara6
+        '
+        Me.compara6.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.compara6.FormattingEnabled = True
+        Me.compara6.Location = New System.Drawing.Point(228, 73)
+        Me.compara6.Name = "compara6"
+        Me.compara6.Size = New System.Drawing.Size(57, 24)
+        Me.compara6.TabIndex = 118
+        '
+        'compara5
+        '
+        Me.compara5.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.compara5.FormattingEnabled = True
+        Me.compara5.Location = New System.Drawing.Point(217, 56)
+        Me.compara5.Name = "compara5"
+        Me.compara5.Size = New System.Drawing.Size(57, 24)
+        Me.compara5.TabIndex = 117
+        '
+        'compara4
+        '
+        Me.compara4.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.compara4.FormattingEnabled = True
+        Me.compara4.Location = New System.Drawing.Point(165, 127)
+        Me.compara4.Name = "compara4"
+        Me.compara4.Size = New System.Drawing.Size(57, 24)
+        Me.compara4.TabIndex = 116
+        '
+        'compara3
+        '
+        Me.compara3.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.compara3.FormattingEnabled = True
+        Me.compara3.Location = New System.Drawing.Point(165, 106)
+        Me.compara3.Name = "compara3"
+        Me.compara3.Size = New System.Drawing.Size(57, 24)
+        Me.compara3.TabIndex = 115
+        '
+        'compara2
+        '
+        Me.compara2.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.compara2.FormattingEnabled = True
+        Me.compara2.Location = New System.Drawing.Point(165, 86)
+        Me.compara2.Name = "compara2"
+        Me.compara2.Size = New System.Drawing.Size(57, 24)
+        Me.compara2.TabIndex = 114
+        '
+        'compara1
+        '
+        Me.compara1.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.compara1.FormattingEnabled = True
+        Me.compara1.Location = New System.Drawing.Point(165, 65)
+        Me.compara1.Name = "compara1"
+        Me.compara1.Size = New System.Drawing.Size(57, 24)
+        Me.compara1.TabIndex = 113
+        '
+        'compara
+        '
+        Me.compara.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.compara.FormattingEnabled = True
+        Me.compara.Location = New System.Drawing.Point(165, 42)
+        Me.compara.Name = "compara"
+        Me.compara.Size = New System.Drawing.Size(57, 24)
+        Me.compara.TabIndex = 112
+        '
+        'compara7
+        '
+        Me.compara7.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.compara7.FormattingEnabled = True
+        Me.compara7.Location = New System.Drawing.Point(231, 104)
+        Me.compara7.Name = "compara7"
+        Me.compara7.Size = New System.Drawing.Size(57, 24)
+        Me.compara7.TabIndex = 120
+        '
+        'compara8
+        '
+        Me.compara8.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.compara8.FormattingEnabled = True
+        Me.compara8.Location = New System.Drawing.Point(231, 127)
+        Me.compara8.Name = "compara8"
+        Me.compara8.Size = New System.Drawing.Size(57, 24)
+        Me.compara8.TabIndex = 121
+        '
+        'Descr
+        '
+        Me.Descr.BackColor = System.Drawing.Color.Transparent
+        Me.Descr.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Descr.ForeColor = System.Drawing.Color.Black
+        Me.Descr.Location = New System.Drawing.Point(103, 159)
+        Me.Descr.Name = "Descr"
+        Me.Descr.Size = New System.Drawing.Size(209, 16)
+        Me.Descr.TabIndex = 122
+        Me.Descr.Text = "Comprimento mais Altura = a nada"
+        Me.Descr.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'leitolarg2
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.BackgroundImage = CType(resources.GetObject("$this.BackgroundImage"), System.Drawing.Image)
+        Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.ClientSize = New System.Drawing.Size(411, 513)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.Descr)
+        Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.compara8)
+        Me.Controls.Add(Me.compara7)
+        Me.Controls.Add(Me.compara6)
+        Me.Controls.Add(Me.compara5)
+        Me.Controls.Add(Me.compara4)
+        Me.Controls.Add(Me.compara3)
+        Me.Controls.Add(Me.compara2)
+        Me.Controls.Add(Me.compara1)
+        Me.Controls.Add(Me.compara)
+        Me.Controls.Add(Me.ListBox1)
+        Me.Controls.Add(Me.Label10)
+        Me.Controls.Add(Me.tpleito)
+        Me.Controls.Add(Me.PictureBox2)
+        Me.Controls.Add(Me.Label9)
+        Me.Controls.Add(Me.raio)
+        Me.Controls.Add(Me.Label8)
+        Me.Controls.Add(Me.montagem)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.tipoaba)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.aba)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.acab)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.larg2)
+        Me.Controls.Add(Me.chapa)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.larg)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
+        Me.Name = "leitolarg2"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Quadro de Medidas"
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents raio As System.Windows.Forms.ComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents montagem As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents tipoaba As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents aba As System.Windows.Forms.ComboBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents acab As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents larg2 As System.Windows.Forms.ComboBox
+    Friend WithEvents chapa As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents larg As System.Windows.Forms.ComboBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents tpleito As System.Windows.Forms.ComboBox
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents compara6 As System.Windows.Forms.ComboBox
+    Friend WithEvents compara5 As System.Windows.Forms.ComboBox
+    Friend WithEvents compara4 As System.Windows.Forms.ComboBox
+    Friend WithEvents compara3 As System.Windows.Forms.ComboBox
+    Friend WithEvents compara2 As System.Windows.Forms.ComboBox
+    Friend WithEvents compara1 As System.Windows.Forms.ComboBox
+    Friend WithEvents compara As System.Windows.Forms.ComboBox
+    Friend WithEvents compara7 As System.Windows.Forms.ComboBox
+    Friend WithEvents compara8 As System.Windows.Forms.ComboBox
+    Friend WithEvents Descr As System.Windows.Forms.Label
+End Class
