@@ -65,7 +65,7 @@ Public Class Form1
                 newform.ShowDialog()
                 Me.Close()
             Case "conexoes"
-                Dim newform As New conexoes
+                Dim newform As New Eletrodutos.Conexões
                 newform.ShowDialog()
                 Me.Close()
             Case "detalhes"

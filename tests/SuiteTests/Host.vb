@@ -1,0 +1,79 @@
+' Drives a program as AutoCAD's LISP does: writes form.cfg (and CONFIG.dpc) into the program's folder,
+' lays out the install files, starts the program's own Form1, acts on the screen it opens and reads
+' the answer files back. The tests run in the programs' folder, so Application.StartupPath is theirs.
+Imports System.Linq
+
+Public Module Host
+
+    Public ReadOnly Folder As String = Application.StartupPath
+
+    Private ReadOnly AnswerFiles As String() = {"resp.dpc", "resp2.dpc", "cancela.cfg", "pause.cfg", "resposta.cfg", "espera.cfg", "xey.cfg", "config.dpc"}
+
+    ' Runs start until it closes; act gets the screen it opened. Returns that screen, or Nothing when
+    ' start opened none (it is then closed here).
+    Public Function Run(start As Form, screenName As String, code As String, act As Action(Of Form)) As Form
+        For Each name In AnswerFiles
+            File.Delete(Path.Combine(Folder, name))
+        Next
+        File.WriteAllText(Path.Combine(Folder, "form.cfg"), screenName & vbCrLf)
+        If code IsNot Nothing Then File.WriteAllText(Path.Combine(Folder, "CONFIG.dpc"), code & vbCrLf)
+        LayOut(code)
+
+        Dim screen As Form = Nothing
+        Dim failure As Exception = Nothing
+        Dim onIdle As EventHandler =
+            Sub()
+                If screen IsNot Nothing Then Return
+                screen = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f IsNot start AndAlso f.Visible)
+                If screen IsNot Nothing Then
+                    act(screen)
+                ElseIf start.Visible Then
+                    start.Close()
+                End If
+            End Sub
+        Dim onError As Threading.ThreadExceptionEventHandler =
+            Sub(sender, e)
+                failure = e.Exception
+                For Each open In Application.OpenForms.Cast(Of Form)().ToList()
+                    open.Close()
+                Next
+            End Sub
+        Dim limit As New Timer With {.Interval = 30000}
+        AddHandler limit.Tick, Sub() onError(Nothing, New Threading.ThreadExceptionEventArgs(New TimeoutException(screenName)))
+        AddHandler Application.Idle, onIdle
+        AddHandler Application.ThreadException, onError
+        Try
+            limit.Start()
+            Application.Run(start)
+        Finally
+            limit.Dispose()
+            RemoveHandler Application.Idle, onIdle
+            RemoveHandler Application.ThreadException, onError
+        End Try
+        If failure IsNot Nothing Then Throw New Exception(screenName & " failed", failure)
+        Return screen
+    End Function
+
+    ' Lays out the install as the start script does (stubs/autocad.sh --layout), for this code.
+    Public Sub LayOut(code As String)
+        Directory.SetCurrentDirectory(Folder)
+        Dim script = Path.Combine(Folder, "..", "..", "..", "..", "stubs", "autocad.sh")
+        Using layout = Process.Start("bash", String.Format("""{0}"" --layout ""{1}"" ""{2}""", script, Folder, code))
+            layout.WaitForExit()
+        End Using
+    End Sub
+
+    Public Function Answer(name As String) As String()
+        Dim file = Path.Combine(Folder, name)
+        Return If(IO.File.Exists(file), IO.File.ReadAllLines(file), Nothing)
+    End Function
+
+    Public Function Find(Of T As Control)(screen As Form, name As String) As T
+        Return DirectCast(screen.Controls.Find(name, True).Single(), T)
+    End Function
+
+    Public Sub Press(screen As Form, button As String)
+        Find(Of Button)(screen, button).PerformClick()
+    End Sub
+
+End Module
