@@ -34,7 +34,7 @@ if [ "$1" = --layout ]; then layout "$2" "${3-}"; exit 0; fi
 # current one) and prints the acad.lsp it appended to.
 registry_value() { # KEY (lowercased path under the store) NAME VALUE
   mkdir -p "$1"
-  local value=${3//&/&amp;}; value=${value//</&lt;}; value=${value//>/&gt;}
+  local value=${3//&/"&amp;"}; value=${value//</"&lt;"}; value=${value//>/"&gt;"}
   printf '<values>\n<value name="%s" type="string">%s</value>\n</values>\n' "$2" "$value" > "$1/values.xml"
 }
 if [ "$1" = config ]; then

@@ -31,7 +31,7 @@ namespace config
 				if (Operators.ConditionalCompareObjectNotEqual(path1, "", false)) {
 					// Drops the last path segment of the install folder; if acadlocation is
 					// missing, InStrRev returns 0 and the length becomes -1, which Left rejects.
-					object pos = Strings.InStrRev(Conversions.ToString(path3), "\\");
+					object pos = Strings.InStrRev(Strings.Replace(Conversions.ToString(path3), "/", @"\"), "\\");
 					path_prog = Strings.Replace(Strings.Left(Conversions.ToString(path3), Conversions.ToInteger(pos) - 1), @"\", @"\\");
 					path_atual = FileSystem.CurDir();
 					if (Strings.Right(Conversions.ToString(path_atual), 1) != @"\")
