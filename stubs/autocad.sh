@@ -11,15 +11,24 @@ root=$(cd "$(dirname "$0")/.." && pwd)
 # Under MONO_IOMAP=all, System.IO maps backslashes to folders but not drive letters, and
 # Image.FromFile opens its path as written. So C:\NORMEREL\normerel.ini stands both as the file
 # of that literal name (File.Exists) and as C:/NORMEREL/normerel.ini (StreamReader), and each
-# picture under the literal name that the code builds, all in the program's folder.
+# picture under the literal name that the code builds, all in the program's folder (File.Exists
+# takes a literal name that starts with a drive letter as it is).
 layout() {
   cd "$1"
   if [ -f normerel.ini ]; then
     mkdir -p C:/NORMEREL
     cp normerel.ini C:/NORMEREL/normerel.ini
     cp normerel.ini 'C:\NORMEREL\normerel.ini'
-    for picture in "${2}a.jpg" "$2.jpg" int.jpg ext.jpg; do cp placeholder.jpg "C:\\NORMEREL\\Imagens\\$picture"; done
+    # The files path ends in a backslash, and the code joins it with "\Imagens\" or "Imagens\".
+    for picture in "${2}a.jpg" "$2.jpg" int.jpg ext.jpg; do
+      cp placeholder.jpg "C:\\NORMEREL\\Imagens\\$picture"
+      cp placeholder.jpg "C:\\NORMEREL\\\\Imagens\\$picture"
+    done
   fi
+  # <StartupPath>\IMAGENS\SELECT\<code>a.jpg: File.Exists looks in folders, the picture is opened by
+  # the literal name beside the program's folder.
+  mkdir -p IMAGENS/SELECT
+  cp placeholder.jpg "IMAGENS/SELECT/${2}a.jpg"
   cp placeholder.jpg "../$(basename "$1")\\IMAGENS\\SELECT\\${2}a.jpg"
 }
 
