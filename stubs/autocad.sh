@@ -76,6 +76,16 @@ rm -f $answers CONFIG.dpc
 printf '%s\r\n' "$2" > form.cfg
 [ -z "$code" ] || printf '%s\r\n' "$code" > CONFIG.dpc
 layout "$dir" "$code"
+# What AutoCAD's LISP leaves for some screens: the style code of bracadeira and vergacomp in
+# C:\NORMEREL\ (the files path; both names, as the ini), and for the junctions the flange height
+# and the piece type (junc.dpc, tipo.dpc: 4th and 5th arguments, e.g. junc DP740 50 ELETROCALHA).
+case "$2" in
+  bracadeira|vergacomp)
+    cfg=$([ "$2" = bracadeira ] && echo braçadeira.cfg || echo verg.cfg)
+    mkdir -p C:/NORMEREL
+    printf '%s\r\n' "$code" > "C:/NORMEREL/$cfg"; cp "C:/NORMEREL/$cfg" "C:\\NORMEREL\\$cfg" ;;
+  junc|junc2|junc3) printf '%s\r\n' "${4-50}" > junc.dpc; printf '%s\r\n' "${5-ELETROCALHA}" > tipo.dpc ;;
+esac
 MONO_IOMAP=all mono "$1.exe" || echo "$1 exited with $?"
 for f in $answers; do
   if [ -f "$f" ]; then echo "== $f"; cat "$f"; fi

@@ -212,6 +212,10 @@ Public Class Form1
                 Dim newform As New xey
                 newform.ShowDialog()
                 Me.Close()
+            Case "Form2"
+                Dim newform As New Form2
+                newform.ShowDialog()
+                Me.Close()
         End Select
     End Sub
 End Class

@@ -241,8 +241,6 @@ Public Class junc2
             arquivo_r0.Close()
         End If
 
-        MsgBox(tipo & " JUNC2")
-        MsgBox(aba & " JUNC2")
 
         Dim p1 As String
         ' Parameters keep the file contents out of the SQL text.

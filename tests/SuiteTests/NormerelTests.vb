@@ -12,6 +12,17 @@ Public Class NormerelTests
     End Sub
 
     <Fact>
+    Public Sub PainelOkAnswersTheBlockOfAnotherPanel()
+        Run(New NORMEREL.Form1, "painel", "DP900",
+            Sub(s)
+                Find(Of ComboBox)(s, "detalhe").SelectedIndex = 2
+                Press(s, "Button1")
+            End Sub)
+        Assert.Equal({"painel_40x20x60"}, Answer("resp2.dpc"))
+        Assert.Equal({"OK"}, Answer("resp.dpc"))
+    End Sub
+
+    <Fact>
     Public Sub PainelCancelAnswersCancel()
         Run(New NORMEREL.Form1, "painel", "DP900", Sub(s) Press(s, "Button2"))
         Assert.Equal({"1"}, Answer("cancela.cfg"))
