@@ -75,9 +75,9 @@ Public Class leitolarg4
         da.Fill(ds, "TPLEITOS")
         conn.Close()
         With tpleito
-            .DataSource = ds.Tables("TPLEITOS").DefaultView
             .DisplayMember = "TPLEITO"
             .ValueMember = "TPLEITO"
+            .DataSource = ds.Tables("TPLEITOS").DefaultView
         End With
         ' Setting SelectedIndex to 0 throws when the list is empty. TPLEITOS, PRODUTOS for this
         ' code, chapas and Padrao each need at least one row.
@@ -201,33 +201,6 @@ Public Class leitolarg4
             larg.SelectedIndex = 0
         End If
 
-        With compara3
-            .DataSource = ds6.Tables("Padrao").DefaultView
-            .DisplayMember = "aba"
-            .ValueMember = "aba"
-        End With
-        compara3.SelectedIndex = 0
-        If Not String.IsNullOrEmpty(compara3.Text) Then
-
-            Dim Text11 As String = compara3.Text
-            Dim valor12 As String
-            Dim index3 As Integer
-            ' aba only has items because tpleito.SelectedIndex was set earlier, and that filled
-            ' aba from leitoaba. Moving the tray-type setup below this loop would leave it empty.
-            Dim ListBoxCount4 As Integer = aba.Items.Count
-            For i = 0 To ListBoxCount4 - 1
-                aba.SelectedIndex = i
-                valor12 = aba.Text
-                If valor12 = Text11 Then
-                    index3 = i
-                End If
-            Next
-            aba.SelectedIndex = index3
-        Else
-            aba.SelectedIndex = 0
-        End If
-
-
         With compara5
             .DataSource = ds6.Tables("Padrao").DefaultView
             .DisplayMember = "aba2"
@@ -305,6 +278,31 @@ Public Class leitolarg4
             tpleito.SelectedIndex = 0
         End If
 
+        With compara3
+            .DataSource = ds6.Tables("Padrao").DefaultView
+            .DisplayMember = "aba"
+            .ValueMember = "aba"
+        End With
+        compara3.SelectedIndex = 0
+        If Not String.IsNullOrEmpty(compara3.Text) Then
+
+            Dim Text11 As String = compara3.Text
+            Dim valor12 As String
+            Dim index3 As Integer
+            ' aba is restored after tpleito: each tpleito change refills aba from leitoaba and
+            ' puts it back on its first row.
+            Dim ListBoxCount4 As Integer = aba.Items.Count
+            For i = 0 To ListBoxCount4 - 1
+                aba.SelectedIndex = i
+                valor12 = aba.Text
+                If valor12 = Text11 Then
+                    index3 = i
+                End If
+            Next
+            aba.SelectedIndex = index3
+        Else
+            aba.SelectedIndex = 0
+        End If
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click

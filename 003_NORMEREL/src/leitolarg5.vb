@@ -89,9 +89,9 @@ Public Class leitolarg5
         adapter3.Fill(str3, "TPLEITOS")
         conn3.Close()
         With tpleito
-            .DataSource = str3.Tables("TPLEITOS").DefaultView
             .DisplayMember = "TPLEITO"
             .ValueMember = "TPLEITO"
+            .DataSource = str3.Tables("TPLEITOS").DefaultView
         End With
         tpleito.SelectedIndex = 0
         acab.SelectedIndex = 0
@@ -108,6 +108,28 @@ Public Class leitolarg5
         conn7.Open()
         adapter7.Fill(str7, "Padrao")
         conn7.Close()
+        'carrega tpleito'
+        With compara6
+            .DataSource = str7.Tables("Padrao").DefaultView
+            .DisplayMember = "tipoleito"
+            .ValueMember = "tipoleito"
+        End With
+        compara6.SelectedIndex = 0
+        If Not String.IsNullOrEmpty(compara6.Text) Then
+            Dim nome_campo As String
+            Dim achou As Integer
+            nome_campo = compara6.Text
+            For indice As Integer = 0 To tpleito.Items.Count - 1
+                tpleito.SelectedIndex = indice
+                Dim text As String = tpleito.Text
+                If text = nome_campo Then
+                    achou = indice
+                End If
+            Next
+            tpleito.SelectedIndex = achou
+        Else
+            tpleito.SelectedIndex = 0
+        End If
         'Carrega a combo chapa'
         With compara
             .DataSource = str7.Tables("Padrao").DefaultView
@@ -180,28 +202,6 @@ Public Class leitolarg5
         End If
 
         'carrega a combo aba fim'
-        'carrega tpleito'
-        With compara6
-            .DataSource = str7.Tables("Padrao").DefaultView
-            .DisplayMember = "tipoleito"
-            .ValueMember = "tipoleito"
-        End With
-        compara6.SelectedIndex = 0
-        If Not String.IsNullOrEmpty(compara6.Text) Then
-            Dim nome_campo As String
-            Dim achou As Integer
-            nome_campo = compara6.Text
-            For indice As Integer = 0 To tpleito.Items.Count - 1
-                tpleito.SelectedIndex = indice
-                Dim text As String = tpleito.Text
-                If text = nome_campo Then
-                    achou = indice
-                End If
-            Next
-            tpleito.SelectedIndex = achou
-        Else
-            tpleito.SelectedIndex = 0
-        End If
     End Sub
     'Button OK ( Fecha o formulario e grava o valor no config)'
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click

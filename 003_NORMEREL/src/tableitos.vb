@@ -66,9 +66,9 @@ Public Class tableitos
         DA.Fill(DS, "tableitos")
         conn.Close()
         With Me.aba
-            .DataSource = DS.Tables("tableitos").DefaultView
             .DisplayMember = "aba"
             .ValueMember = "aba"
+            .DataSource = DS.Tables("tableitos").DefaultView
         End With
         ' Setting index 0 fires aba_SelectedIndexChanged, which fills distancia, then largura,
         ' then carga in turn, so loading ends with every box on the first row of its level.
@@ -102,9 +102,9 @@ Public Class tableitos
         conn.Close()
 
         With Me.distancia
-            .DataSource = DS.Tables("tableitos").DefaultView
             .DisplayMember = "distancia"
             .ValueMember = "distancia"
+            .DataSource = DS.Tables("tableitos").DefaultView
         End With
         distancia.SelectedIndex = 0
     End Sub
@@ -129,9 +129,9 @@ Public Class tableitos
         DA.Fill(DS, "tableitos")
         conn.Close()
         With Me.largura
-            .DataSource = DS.Tables("tableitos").DefaultView
             .DisplayMember = "largura"
             .ValueMember = "largura"
+            .DataSource = DS.Tables("tableitos").DefaultView
         End With
         largura.SelectedIndex = 0
 
