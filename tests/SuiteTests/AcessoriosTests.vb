@@ -211,7 +211,7 @@ Public Class AcessoriosTests
         Assert.Equal({"1"}, Answer("pause.cfg"))
     End Sub
 
-    <Fact(Skip:="Eletrodutos.Conexões.resources is embedded as Eletrodutos.Conex_es.resources (004_Eletrodutos, its own start)")>
+    <Fact>
     Public Sub ConexoesAnswersBothSizesAndTypeOfTheReducer()
         Run(New NORMEREL.Form1, "conexoes", "DP011",
             Sub(s)
@@ -253,7 +253,7 @@ Public Class AcessoriosTests
     <InlineData("vergacomp", "DP609", "Button2", "pause.cfg")>
     <InlineData("detalhes", "DP900", "Button2", "pause.cfg")>
     <InlineData("sobre", "DP900", "Button1", "pause.cfg")>
-    <InlineData("conexoes", "DP011", "Button2", "espera.cfg", Skip:="Eletrodutos.Conexões.resources is embedded as Eletrodutos.Conex_es.resources (004_Eletrodutos, its own start)")>
+    <InlineData("conexoes", "DP011", "Button2", "espera.cfg")>
     Public Sub CancelAnswersCancel(screen As String, code As String, button As String, pause As String)
         LeaveInFiles("braçadeira.cfg", code)
         LeaveInFiles("verg.cfg", code)

@@ -21,22 +21,26 @@ Public Module Host
 
         Dim screen As Form = Nothing
         Dim failure As Exception = Nothing
-        Dim onIdle As EventHandler =
-            Sub()
-                If screen IsNot Nothing Then Return
-                screen = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f IsNot start AndAlso f.Visible)
-                If screen IsNot Nothing Then
-                    act(screen)
-                ElseIf start.Visible Then
-                    start.Close()
-                End If
-            End Sub
         Dim onError As Threading.ThreadExceptionEventHandler =
             Sub(sender, e)
                 failure = e.Exception
                 For Each open In Application.OpenForms.Cast(Of Form)().ToList()
                     open.Close()
                 Next
+            End Sub
+        Dim onIdle As EventHandler =
+            Sub()
+                If screen IsNot Nothing Then Return
+                screen = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f IsNot start AndAlso f.Visible)
+                If screen IsNot Nothing Then
+                    Try
+                        act(screen)
+                    Catch failed As Exception
+                        onError(Nothing, New Threading.ThreadExceptionEventArgs(failed))
+                    End Try
+                ElseIf start.Visible Then
+                    start.Close()
+                End If
             End Sub
         Dim limit As New Timer With {.Interval = 30000}
         AddHandler limit.Tick, Sub() onError(Nothing, New Threading.ThreadExceptionEventArgs(New TimeoutException(screenName)))

@@ -1,0 +1,30 @@
+Public Class Form1
+
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+        ' Only the first line of form.cfg is read, and it must exactly match one of the two
+        ' dialog class names. A missing or empty file, or any other name, leaves this form open.
+        Dim sFile As String
+        sFile = Application.StartupPath & "\form.cfg"
+
+        Dim sr As System.IO.StreamReader
+        If System.IO.File.Exists(sFile) Then
+            sr = New System.IO.StreamReader(sFile)
+            Dim sName As String = sr.ReadLine()
+            sr.Close()
+
+            Select Case sName
+                Case "Conexões"
+                    Dim conexoes As New Conexões
+                    conexoes.ShowDialog()
+                    Me.Close()
+                Case "ConexõesCaixas"
+                    Dim caixas As New ConexõesCaixas
+                    caixas.ShowDialog()
+                    Me.Close()
+            End Select
+        End If
+
+    End Sub
+
+End Class
