@@ -88,5 +88,5 @@ case "$2" in
 esac
 MONO_IOMAP=all mono "$1.exe" || echo "$1 exited with $?"
 for f in $answers; do
-  if [ -f "$f" ]; then echo "== $f"; cat "$f"; fi
+  if [ -f "$f" ]; then echo "== $f"; iconv -f WINDOWS-1252 -t UTF-8 "$f"; fi
 done

@@ -1,6 +1,7 @@
 ' Stand-in for the Windows Script Runtime's Scripting.FileSystemObject, a COM class that is not to be
 ' had here. CreateObject("Scripting.FileSystemObject") finds this class by its ProgId; it writes real
-' text files through System.IO, with only the members the suite calls.
+' text files through System.IO, in the Windows ANSI code page as CreateTextFile does, with only the
+' members the suite calls.
 Imports System.Runtime.InteropServices
 
 Namespace Scripting
@@ -12,7 +13,7 @@ Namespace Scripting
             If Not overwrite AndAlso IO.File.Exists(fileName) Then
                 Throw New IO.IOException("File already exists: " & fileName)
             End If
-            Return New TextStream(New IO.StreamWriter(fileName, False))
+            Return New TextStream(New IO.StreamWriter(fileName, False, Text.Encoding.GetEncoding(1252)))
         End Function
 
     End Class

@@ -67,9 +67,10 @@ Public Module Host
         End Using
     End Sub
 
+    ' The lines of an answer file (written in the ANSI code page), or Nothing when it is missing.
     Public Function Answer(name As String) As String()
         Dim file = Path.Combine(Folder, name)
-        Return If(IO.File.Exists(file), IO.File.ReadAllLines(file), Nothing)
+        Return If(IO.File.Exists(file), IO.File.ReadAllLines(file, Text.Encoding.GetEncoding(1252)), Nothing)
     End Function
 
     Public Function Find(Of T As Control)(screen As Form, name As String) As T
