@@ -25,6 +25,8 @@ layout() {
       cp placeholder.jpg "C:\\NORMEREL\\\\Imagens\\$picture"
     done
   fi
+  # Cargas reads config.dpc: one file with CONFIG.dpc on Windows, whose names ignore case (MONO_IOMAP does not).
+  [ ! -f Cargas.exe ] || [ ! -f CONFIG.dpc ] || ln -sf CONFIG.dpc config.dpc
   # <StartupPath>\IMAGENS\SELECT\<code>a.jpg: File.Exists looks in folders, the picture is opened by
   # the literal name beside the program's folder.
   mkdir -p IMAGENS/SELECT

@@ -38,9 +38,9 @@ Public Class EletroCalhas
         da.Fill(ds, "eletrocalhas")
         con.Close()
         With CbLargura
-            .DataSource = ds.Tables("eletrocalhas").DefaultView
             .DisplayMember = "largura"
             .ValueMember = "largura"
+            .DataSource = ds.Tables("eletrocalhas").DefaultView
         End With
 
         ' Setting index 0 throws if the query returned no widths for this type.
@@ -72,9 +72,9 @@ Public Class EletroCalhas
         da.Fill(ds, "eletrocalhas")
         con.Close()
         With CbAba
-            .DataSource = ds.Tables("eletrocalhas").DefaultView
             .DisplayMember = "aba"
             .ValueMember = "aba"
+            .DataSource = ds.Tables("eletrocalhas").DefaultView
         End With
 
         CbAba.SelectedIndex = 0
@@ -101,9 +101,9 @@ Public Class EletroCalhas
         da.Fill(ds, "eletrocalhas")
         con.Close()
         With CbChapa
-            .DataSource = ds.Tables("eletrocalhas").DefaultView
             .DisplayMember = "chapa"
             .ValueMember = "chapa"
+            .DataSource = ds.Tables("eletrocalhas").DefaultView
         End With
 
         CbChapa.SelectedIndex = 0

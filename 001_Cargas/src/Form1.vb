@@ -2,8 +2,8 @@ Public Class Form1
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        ' Only the first line of form.cfg is read, and it must exactly match one of the three
-        ' table form names.
+        ' Only the first line of form.cfg is read, and it must exactly match one of the form
+        ' names below.
         Dim sFile As String
         sFile = Application.StartupPath & "\form.cfg"
 
@@ -27,6 +27,14 @@ Public Class Form1
                 Case "EletroCalhas"
                     Dim eletroCalhas As New EletroCalhas
                     eletroCalhas.ShowDialog()
+                    Me.Close()
+                Case "Form2"
+                    Dim form2 As New Form2
+                    form2.ShowDialog()
+                    Me.Close()
+                Case "Geral"
+                    Dim geral As New Geral
+                    geral.ShowDialog()
                     Me.Close()
                 Case Else
 

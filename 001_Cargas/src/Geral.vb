@@ -49,9 +49,9 @@ Public Class Geral
         da.Fill(Ds, "leitos")
         Conx.Close()
         With LeitosCbLongarina
-            .DataSource = (Ds.Tables("leitos").DefaultView)
             .DisplayMember = "longarina"
             .ValueMember = "longarina"
+            .DataSource = (Ds.Tables("leitos").DefaultView)
         End With
         LeitosCbLongarina.SelectedIndex = 0
     End Sub
@@ -142,7 +142,8 @@ Public Class Geral
         ' mouse-up on the text box brings the combo forward again.
         LeitosTxtDescr.Text = LeitosDescr.SelectedItem
         LeitosDescr.SendToBack()
-        ' Moving the width to index 0 restarts the Leitos lookup chain with the new type.
+        ' Moving the width to index 1 and then 0 restarts the Leitos lookup chain with the new type.
+        LeitosCbLargura.SelectedIndex = 1
         LeitosCbLargura.SelectedIndex = 0
     End Sub
 
@@ -351,9 +352,9 @@ Public Class Geral
         da.Fill(Ds, "perfilados")
         Conx.Close()
         With PerfiladosCbMedidas
-            .DataSource = (Ds.Tables("perfilados").DefaultView)
             .DisplayMember = "medidas"
             .ValueMember = "medidas"
+            .DataSource = (Ds.Tables("perfilados").DefaultView)
         End With
         If flag = "1 then" Then
             PerfiladosCbMedidas.SelectedIndex = 0
@@ -376,9 +377,9 @@ Public Class Geral
         da.Fill(Ds, "perfilados")
         Conx.Close()
         With PerfiladosCbChapa
-            .DataSource = (Ds.Tables("perfilados").DefaultView)
             .DisplayMember = "chapa"
             .ValueMember = "chapa"
+            .DataSource = (Ds.Tables("perfilados").DefaultView)
         End With
     End Sub
 

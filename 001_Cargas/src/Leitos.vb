@@ -35,9 +35,9 @@ Public Class Leitos
         da.Fill(ds, "leitos")
         connection.Close()
         Dim lts As ComboBox = Me.CbLongarina
-        lts.DataSource = ds.Tables("leitos").DefaultView
         lts.DisplayMember = "longarina"
         lts.ValueMember = "longarina"
+        lts.DataSource = ds.Tables("leitos").DefaultView
         lts = Nothing
         ' This raises CbLongarina_SelectedIndexChanged, which fills the description and load
         ' fields for the chosen rail.

@@ -58,9 +58,9 @@ Public Class Perfilados
         dta.Fill(dtset, "perfilados")
         conn.Close()
         With CbMedidas
-            .DataSource = dtset.Tables("perfilados").DefaultView
             .DisplayMember = "medidas"
             .ValueMember = "medidas"
+            .DataSource = dtset.Tables("perfilados").DefaultView
         End With
 
         ' Throws when the query returns no sizes for this type. Selecting here fills CbChapa
@@ -92,9 +92,9 @@ Public Class Perfilados
         conn.Close()
 
         With CbChapa
-            .DataSource = dtset.Tables("perfilados").DefaultView
             .DisplayMember = "chapa"
             .ValueMember = "chapa"
+            .DataSource = dtset.Tables("perfilados").DefaultView
         End With
 
         ' Adding a second binding to the same property throws, so the old binding is removed first
