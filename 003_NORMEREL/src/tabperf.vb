@@ -48,9 +48,9 @@ Public Class tabperf
         dpbd.Close()
 
         With perfil
-            .DataSource = ds.Tables("tabperf").DefaultView
             .DisplayMember = "perfil"
             .ValueMember = "perfil"
+            .DataSource = ds.Tables("tabperf").DefaultView
         End With
         ' Needs at least one row; on an empty table this index assignment throws.
         perfil.SelectedIndex = 0
@@ -74,9 +74,9 @@ Public Class tabperf
         dpbd.Close()
 
         With distancia
-            .DataSource = ds.Tables("tabperf").DefaultView
             .DisplayMember = "distancia"
             .ValueMember = "distancia"
+            .DataSource = ds.Tables("tabperf").DefaultView
         End With
         distancia.SelectedIndex = 0
     End Sub
@@ -98,9 +98,9 @@ Public Class tabperf
         dpbd.Close()
 
         With chapa
-            .DataSource = ds.Tables("tabperf").DefaultView
             .DisplayMember = "chapa"
             .ValueMember = "chapa"
+            .DataSource = ds.Tables("tabperf").DefaultView
         End With
         chapa.SelectedIndex = 0
     End Sub
