@@ -32,19 +32,8 @@ Public Class PerfiladoTests
         End Using
     End Function
 
-    ' Host.Run as it is, but a failure inside act closes the screen and is thrown after the run.
     Private Shared Sub Open(screen As String, code As String, act As Action(Of Form))
-        Dim failure As Exception = Nothing
-        Run(New NORMEREL.Form1, screen, code,
-            Sub(s)
-                Try
-                    act(s)
-                Catch e As Exception
-                    failure = e
-                    s.Close()
-                End Try
-            End Sub)
-        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+        Run(New NORMEREL.Form1, screen, code, act)
     End Sub
 
     Private Shared Function Combo(s As Form, name As String) As ComboBox
