@@ -72,7 +72,9 @@ esac
 code=${3-}
 answers="resp.dpc resp2.dpc cancela.cfg pause.cfg resposta.cfg espera.cfg xey.cfg config.dpc"
 cd "$dir"
-rm -f $answers CONFIG.dpc
+rm -f ${answers/xey.cfg/} CONFIG.dpc
+# xey reads the width that eletrocalha left in xey.cfg.
+[ "$2" = xey ] || rm -f xey.cfg
 printf '%s\r\n' "$2" > form.cfg
 [ -z "$code" ] || printf '%s\r\n' "$code" > CONFIG.dpc
 layout "$dir" "$code"

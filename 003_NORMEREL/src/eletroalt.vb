@@ -420,13 +420,13 @@ Public Class eletroalt
             Else
                 chapa.Text = "#18"
             End If
-        Else
+        ElseIf codigo <> "DP751" And codigo <> "DP752" Then
 
 
             ' Abaixo seleciona do bando de dados as medidas de entrada.
             Dim conn3 As String = "data source=" & Application.StartupPath & "\LORMETRA.SDF"
-            ' Every code outside the DP746 group, including DP751 and DP752, ends here with the
-            ' generic ELETROCALHAS list, which replaces the list bound earlier.
+            ' Every code outside the DP746 and DP751 groups ends here with the generic
+            ' ELETROCALHAS list; DP751 and DP752 keep their diameters from DPABAS.
             Dim connsci3 As New SqlCe.SqlCeConnection(conn3)
 
             Dim sqlProd3 = "Select POS,ABA from abas where TIPO= 'ELETROCALHAS' order by POS"
@@ -560,25 +560,6 @@ Public Class eletroalt
 
             Label2.Text = "Altura"
 
-            Dim conn3 As String
-            conn3 = "data source=" & Application.StartupPath & "\LORMETRA.SDF"
-            Dim connsci3 As New SqlCe.SqlCeConnection(conn3)
-
-            Dim sqlProd3 = "Select POS,ABA from abas where TIPO= 'ELETROCALHAS' order by POS"
-
-            Dim dadosBusca3 As DataSet = New DataSet
-            Dim da3 As New SqlCeDataAdapter(sqlProd3.ToString, connsci3)
-            connsci3.Open()
-            da3.Fill(dadosBusca3, "DPABAS")
-            connsci3.Close()
-
-            With aba
-                .DataSource = dadosBusca3.Tables("DPABAS").DefaultView
-                .DisplayMember = "ABA"
-                .ValueMember = "ABA"
-            End With
-
-            aba.SelectedIndex = 0
             flexa.Text = " "
 
         End If

@@ -49,9 +49,9 @@ Public Class tabelet
         con.Close()
 
         With aba
-            .DataSource = ds.Tables("tabelet").DefaultView
             .DisplayMember = "aba"
             .ValueMember = "aba"
+            .DataSource = ds.Tables("tabelet").DefaultView
         End With
         ' Needs at least one row; with none, setting index 0 throws.
         aba.SelectedIndex = 0
@@ -77,9 +77,9 @@ Public Class tabelet
         con.Close()
 
         With largura
-            .DataSource = ds.Tables("tabelet").DefaultView
             .DisplayMember = "largura"
             .ValueMember = "largura"
+            .DataSource = ds.Tables("tabelet").DefaultView
         End With
         ' This fires largura_SelectedIndexChanged with the new aba and distancia pair.
         largura.SelectedIndex = 0
@@ -101,9 +101,9 @@ Public Class tabelet
         con.Close()
 
         With distancia
-            .DataSource = ds.Tables("tabelet").DefaultView
             .DisplayMember = "distancia"
             .ValueMember = "distancia"
+            .DataSource = ds.Tables("tabelet").DefaultView
         End With
         ' This fires distancia_SelectedIndexChanged, which refills largura.
         distancia.SelectedIndex = 0

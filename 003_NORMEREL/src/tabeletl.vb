@@ -40,9 +40,9 @@ Public Class tabeletl
         da.Fill(ds, "tabeletl")
         con.Close()
         With aba
-            .DataSource = ds.Tables("tabeletl").DefaultView
             .DisplayMember = "aba"
             .ValueMember = "aba"
+            .DataSource = ds.Tables("tabeletl").DefaultView
         End With
 
         ' Setting index 0 raises aba_SelectedIndexChanged, which fills distancia and so on down
@@ -63,9 +63,9 @@ Public Class tabeletl
         da.Fill(ds, "tabeletl")
         con.Close()
         With largura
-            .DataSource = ds.Tables("tabeletl").DefaultView
             .DisplayMember = "largura"
             .ValueMember = "largura"
+            .DataSource = ds.Tables("tabeletl").DefaultView
         End With
         largura.SelectedIndex = 0
     End Sub
@@ -82,9 +82,9 @@ Public Class tabeletl
         da.Fill(ds, "tabeletl")
         con.Close()
         With distancia
-            .DataSource = ds.Tables("tabeletl").DefaultView
             .DisplayMember = "distancia"
             .ValueMember = "distancia"
+            .DataSource = ds.Tables("tabeletl").DefaultView
         End With
         ' This fires distancia_SelectedIndexChanged, which queries with aba.Text and
         ' distancia.Text, so both must already show the new choice.

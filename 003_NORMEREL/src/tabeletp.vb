@@ -41,9 +41,9 @@ Public Class tabeletp
 
 
         With aba
-            .DataSource = ds.Tables("tabeletp").DefaultView
             .DisplayMember = "aba"
             .ValueMember = "aba"
+            .DataSource = ds.Tables("tabeletp").DefaultView
         End With
         ' Selecting the first flange size raises aba_SelectedIndexChanged, which fills the
         ' distances, then the widths, then the load; an empty table makes this assignment throw.
@@ -102,9 +102,9 @@ Public Class tabeletp
 
 
         With distancia
-            .DataSource = ds.Tables("tabeletp").DefaultView
             .DisplayMember = "distancia"
             .ValueMember = "distancia"
+            .DataSource = ds.Tables("tabeletp").DefaultView
         End With
         ' Selecting the first distance refills the widths, so a new flange size resets both lower
         ' choices.
@@ -130,9 +130,9 @@ Public Class tabeletp
 
 
         With largura
-            .DataSource = ds.Tables("tabeletp").DefaultView
             .DisplayMember = "largura"
             .ValueMember = "largura"
+            .DataSource = ds.Tables("tabeletp").DefaultView
         End With
         largura.SelectedIndex = 0
     End Sub
