@@ -1,28 +1,13 @@
-Imports System.Data.SqlServerCe
 Imports Xunit
 
 ' The cable-tray screens of NORMEREL (eletrocalha and its accessories, the load tables and xey).
-' They share Padrao's 'eletrocalha' row, which each test sets back to the data script's values.
+' They share Padrao's 'eletrocalha' row: each test starts from the data script's.
 Public Class EletrocalhaTests
 
     Private Const GF = "GF - Galvanizado à fogo"
 
     Public Sub New()
-        Using db As New SqlCeConnection("data source=" & Folder & "\LORMETRA.SDF")
-            db.Open()
-            Call New SqlCeCommand("Update Padrao Set chapa='#18', acabamento='" & GF & "', largura='300', largura2='200'," &
-                " aba='100', aba2='50', perfurado='0', raio='200', tampa='1', tipotampa='Tampa de pressão para eletrocalha'" &
-                " where tipopeça='eletrocalha'", db).ExecuteNonQuery()
-        End Using
-    End Sub
-
-    Private Shared Function Combo(s As Form, name As String) As ComboBox
-        Return Find(Of ComboBox)(s, name)
-    End Function
-
-    Private Shared Sub Choose(s As Form, name As String, text As String)
-        Dim box = Combo(s, name)
-        box.SelectedIndex = box.FindStringExact(text)
+        FreshData()
     End Sub
 
     Private Shared Sub AssertOk()
@@ -78,11 +63,7 @@ Public Class EletrocalhaTests
                 Press(s, "Button1")
             End Sub)
         Assert.Equal({"DP703", "#18"}, Answer("resp2.dpc"))
-        Using db As New SqlCeConnection("data source=" & Folder & "\LORMETRA.SDF")
-            db.Open()
-            Dim row = New SqlCeCommand("Select perfurado || '|' || tampa || '|' || tipotampa from Padrao where tipopeça='eletrocalha'", db).ExecuteScalar()
-            Assert.Equal("1|0|Tampa de encaixe para eletrocalha", row)
-        End Using
+        Assert.Equal({"1", "0", "Tampa de encaixe para eletrocalha"}, Sql("Select perfurado, tampa, tipotampa from Padrao where tipopeça='eletrocalha'"))
     End Sub
 
     ' DP740/741 list the flange heights; choosing one used to rebind the list until the stack overflowed.

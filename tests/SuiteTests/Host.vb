@@ -1,11 +1,15 @@
 ' Drives a program as AutoCAD's LISP does: writes form.cfg (and CONFIG.dpc) into the program's folder,
 ' lays out the install files, starts the program's own Form1, acts on the screen it opens and reads
 ' the answer files back. The tests run in the programs' folder, so Application.StartupPath is theirs.
+Imports System.Data.SqlServerCe
 Imports System.Linq
 
 Public Module Host
 
     Public ReadOnly Folder As String = Application.StartupPath
+
+    ' LORMETRA.SDF as the build made it, read before any test runs a screen that stores defaults.
+    Private ReadOnly BuiltData As Byte() = File.ReadAllBytes(Path.Combine(Folder, "LORMETRA.SDF"))
 
     Private ReadOnly AnswerFiles As String() = {"resp.dpc", "resp2.dpc", "cancela.cfg", "pause.cfg", "resposta.cfg", "espera.cfg", "xey.cfg", "config.dpc"}
 
@@ -73,9 +77,37 @@ Public Module Host
         Return If(IO.File.Exists(file), IO.File.ReadAllLines(file, Text.Encoding.GetEncoding(1252)), Nothing)
     End Function
 
+    ' Puts LORMETRA.SDF back as the build made it, so a test starts from the data script's defaults.
+    Public Sub FreshData()
+        File.WriteAllBytes(Path.Combine(Folder, "LORMETRA.SDF"), BuiltData)
+    End Sub
+
+    ' Runs SQL on the programs' LORMETRA.SDF with @p0, @p1, ... and returns the first row's columns.
+    Public Function Sql(command As String, ParamArray values As String()) As String()
+        Using conn As New SqlCeConnection("data source=" & Folder & "\LORMETRA.SDF"), cmd As New SqlCeCommand(command, conn)
+            For i = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            conn.Open()
+            Using reader = cmd.ExecuteReader()
+                If Not reader.Read() Then Return Nothing
+                Return Enumerable.Range(0, reader.FieldCount).Select(Function(i) reader(i).ToString()).ToArray()
+            End Using
+        End Using
+    End Function
+
     Public Function Find(Of T As Control)(screen As Form, name As String) As T
         Return DirectCast(screen.Controls.Find(name, True).Single(), T)
     End Function
+
+    Public Function Combo(screen As Form, name As String) As ComboBox
+        Return Find(Of ComboBox)(screen, name)
+    End Function
+
+    ' Selects the item of a screen's list whose text is this one.
+    Public Sub Choose(screen As Form, name As String, text As String)
+        Combo(screen, name).SelectedIndex = Combo(screen, name).FindStringExact(text)
+    End Sub
 
     Public Sub Press(screen As Form, button As String)
         Find(Of Button)(screen, button).PerformClick()

@@ -1,4 +1,3 @@
-Imports System.Data.SqlServerCe
 Imports Xunit
 
 ' The cable ladder (leitos) screens of NORMEREL. They all share Padrao's 'leito' row, so each test
@@ -9,16 +8,7 @@ Public Class LeitosTests
     Private Const PZ = "PZ - Pré-Zincado à fogo"
 
     Public Sub New()
-        Dim values(,) As String = {{"@chapa", "#14"}, {"@acab", GF}, {"@larg", "300"}, {"@larg2", "200"}, {"@aba", "100"}, {"@aba2", "160"},
-            {"@tipoaba", "Externa"}, {"@tipoleito", "DP802"}, {"@perf", "Soldado"}, {"@raio", "520"}, {"@tampa", "0"}, {"@tipotampa", "DP853 = Encaixe"}}
-        Using conn As New SqlCeConnection("data source=" & Folder & "\LORMETRA.SDF")
-            Dim cmd As New SqlCeCommand("Update Padrao Set chapa=@chapa, acabamento=@acab, largura=@larg, largura2=@larg2, aba=@aba, aba2=@aba2, tipoaba=@tipoaba, tipoleito=@tipoleito, perfurado=@perf, raio=@raio, tampa=@tampa, tipotampa=@tipotampa where tipopeça='leito'", conn)
-            For i = 0 To values.GetUpperBound(0)
-                cmd.Parameters.AddWithValue(values(i, 0), values(i, 1))
-            Next
-            conn.Open()
-            cmd.ExecuteNonQuery()
-        End Using
+        FreshData()
         File.Delete(Path.Combine(Folder, "leitos.dpc"))
     End Sub
 

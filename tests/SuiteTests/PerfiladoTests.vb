@@ -1,47 +1,19 @@
 Imports Xunit
-Imports System.Data.SqlServerCe
 
 ' The perfilado and aramado screens of NORMEREL: each is opened through Form1 with a product code of
 ' the data, a choice is changed, and OK's answer files and stored defaults (Padrao) are checked.
 Public Class PerfiladoTests
-    Implements IDisposable
 
     Private Const Pressao = "Tampa de pressão para perfilado", Encaixe = "Tampa de encaixe para perfilado"
     Private Const Columns = "chapa, acabamento, largura, largura2, aba, tampa, tipotampa"
 
-    ' The Padrao rows these screens store into, put back after each test for the other screens' tests.
-    Private ReadOnly saved As String()() = {"perfilado", "aceperf", "aramado"}.Select(Function(t) Sql("select " & Columns & ", tipopeça from Padrao where tipopeça=@p0", t)).ToArray()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each row In saved
-            Sql("update Padrao set chapa=@p0, acabamento=@p1, largura=@p2, largura2=@p3, aba=@p4, tampa=@p5, tipotampa=@p6 where tipopeça=@p7", row)
-        Next
+    ' These screens store their defaults in Padrao: each test starts from the data script's.
+    Public Sub New()
+        FreshData()
     End Sub
-
-    ' Runs SQL on the programs' LORMETRA.SDF with @p0, @p1, ... and returns the first row's columns.
-    Private Shared Function Sql(command As String, ParamArray values As String()) As String()
-        Using conn As New SqlCeConnection("data source=" & Folder & "\LORMETRA.SDF"), cmd As New SqlCeCommand(command, conn)
-            For i = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, values(i))
-            Next
-            conn.Open()
-            Using reader = cmd.ExecuteReader()
-                If Not reader.Read() Then Return Nothing
-                Return Enumerable.Range(0, reader.FieldCount).Select(Function(i) reader(i).ToString()).ToArray()
-            End Using
-        End Using
-    End Function
 
     Private Shared Sub Open(screen As String, code As String, act As Action(Of Form))
         Run(New NORMEREL.Form1, screen, code, act)
-    End Sub
-
-    Private Shared Function Combo(s As Form, name As String) As ComboBox
-        Return Find(Of ComboBox)(s, name)
-    End Function
-
-    Private Shared Sub Choose(s As Form, name As String, text As String)
-        Combo(s, name).SelectedIndex = Combo(s, name).FindStringExact(text)
     End Sub
 
     <Fact>
