@@ -34,7 +34,8 @@ INSERT INTO PRODUTOS VALUES
  ('DP751','Gancho para eletrocalha',400),('DP752','Gancho duplo para eletrocalha',400),
  ('DP753','Saída para eletroduto',400),('DP754','Saída lateral para eletroduto',400),
  ('DP755','Curva de inclinação regulável',400),
- ('DP800','Leito leve',3000),('DP802-200','Leito semipesado 200',3000),('DP802-250','Leito semipesado 250',3000),
+ ('DP800','Leito leve',3000),('DP801','Leito leve estampado',3000),
+ ('DP802-200','Leito semipesado 200',3000),('DP802-250','Leito semipesado 250',3000),
  ('DP802-500','Leito semipesado 500',3000),('DP803-200','Leito semipesado reforçado 200',3000),
  ('DP803-250','Leito semipesado reforçado 250',3000),('DP803-500','Leito semipesado reforçado 500',3000),
  ('DP804-250','Leito pesado 250',3000),('DP804-500','Leito pesado 500',3000),
@@ -145,7 +146,7 @@ INSERT INTO JUNC SELECT a.column1, 'ELETROCALHA', p.column2, p.column1, 'Junçã
  FROM (VALUES ('50'),('75'),('100'),('150')) a,
  (VALUES ('DP740','Tala de junção reta'),('DP741','Tala de junção articulada')) p ORDER BY 1, 4;
 INSERT INTO JUNC SELECT a.column1, 'LEITO', p.column2, p.column1, 'Junção de leito'
- FROM (VALUES ('75'),('100'),('150')) a,
+ FROM (VALUES ('60'),('75'),('100'),('150')) a,
  (VALUES ('DP844','Tala de junção reta'),('DP852','Tala de junção reforçada')) p ORDER BY 1, 4;
 
 -- Load tables (kg). Every combination of the listed values has a row, so any choice answers.
@@ -167,7 +168,9 @@ INSERT INTO tabperf SELECT p.column1, d.column1, c.column1, p.column2 * c.column
  ORDER BY p.column2 DESC, 2, c.column2;
 CREATE TABLE tableitos (codigo TEXT COLLATE NOCASE, aba TEXT, distancia INTEGER, largura INTEGER, carga INTEGER);
 INSERT INTO tableitos SELECT c.column1, a.column1, d.column1, l.column1, c.column2 * a.column2 / d.column1 + l.column1 / 10
- FROM (VALUES ('DP800',100),('DP802-200',160)) c, (VALUES ('75',2000),('100',3000)) a,
+ FROM (VALUES ('DP800',100),('DP801',110),('DP802-200',160),('DP802-250',170),('DP802-500',200),
+ ('DP803-200',190),('DP803-250',200),('DP803-500',240),('DP804-250',260),('DP804-500',300),
+ ('DP805-250',320),('DP805-500',380)) c, (VALUES ('75',2000),('100',3000)) a,
  (VALUES (1500),(2000),(3000)) d, (VALUES (300),(400)) l ORDER BY 1, a.column2, 3, 4;
 
 -- Detail drawings of the detalhes screen: the name listed and the block answered.

@@ -191,12 +191,14 @@ Public Class leitos
 
 
         acab.SelectedIndex = 0
-        ' Suffixed codes share the data of their base code, for example DP802-250 uses DP802. Any
-        ' code not listed leaves codigofake unset, and the lookups and the saved tipoleito then
-        ' use an empty string.
+        ' Suffixed codes share the data of their base code, for example DP802-250 uses DP802;
+        ' DP800 and DP801 are their own. Any code not listed leaves codigofake unset, and the
+        ' lookups and the saved tipoleito then use an empty string.
         Select Case codigo
             Case "DP800"
                 codigofake = "DP800"
+            Case "DP801"
+                codigofake = "DP801"
             Case "DP802-200"
                 codigofake = "DP802"
             Case "DP802-250"

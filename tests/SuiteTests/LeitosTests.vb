@@ -45,6 +45,20 @@ Public Class LeitosTests
     End Sub
 
     <Fact>
+    Public Sub LeitosDP801OffersItsOwnFlangesWithoutAssembly()
+        Dim flanges As String() = Nothing, assembly As Boolean = True
+        Run(New NORMEREL.Form1, "leitos", "DP801",
+            Sub(s)
+                flanges = Combo(s, "aba").Items.Cast(Of Data.DataRowView)().Select(Function(r) r("ABA").ToString()).ToArray()
+                assembly = Combo(s, "montagem").Enabled
+                Press(s, "Button1")
+            End Sub)
+        Assert.Equal({"60", "75"}, flanges)
+        Assert.False(assembly)
+        Assert.Equal({"OK", "DP801", "3000", "300", "60"}, Answer("resp.dpc").Take(5))
+    End Sub
+
+    <Fact>
     Public Sub LeitosProjectLengthCoverAndAssemblyAreAnsweredAndStored()
         Dim shown As String() = Nothing
         Run(New NORMEREL.Form1, "leitos", "DP803-250",
@@ -255,7 +269,7 @@ Public Class LeitosTests
     <Fact>
     Public Sub TableitosShowsTheLoadOfTheChosenSpanAndCloses()
         Dim carga As New List(Of String)
-        Run(New NORMEREL.Form1, "tableitos", "DP802-200",
+        Run(New NORMEREL.Form1, "tableitos", "DP804-250",
             Sub(s)
                 carga.AddRange(Texts(s, "descr", "aba", "distancia", "largura", "carga"))
                 Find(Of ComboBox)(s, "aba").SelectedIndex = 1
@@ -265,7 +279,7 @@ Public Class LeitosTests
                 carga.Add(Txt(s, "carga"))
                 Press(s, "Button1")
             End Sub)
-        Assert.Equal({"Leito semipesado 200", "75", "1500", "300", "243", "1500", "300", "350", "200"}, carga)
+        Assert.Equal({"Leito pesado 250", "75", "1500", "300", "376", "1500", "300", "550", "300"}, carga)
         Assert.Equal({"0"}, Answer("cancela.cfg"))
         Assert.Equal({"1"}, Answer("pause.cfg"))
         Assert.Null(Answer("resp.dpc"))
