@@ -20,9 +20,15 @@ layout() {
     cp normerel.ini C:/NORMEREL/normerel.ini
     cp normerel.ini 'C:\NORMEREL\normerel.ini'
     # The files path ends in a backslash, and the code joins it with "\Imagens\" or "Imagens\".
-    for picture in "${2}a.jpg" "$2.jpg" int.jpg ext.jpg; do
-      cp placeholder.jpg "C:\\NORMEREL\\Imagens\\$picture"
-      cp placeholder.jpg "C:\\NORMEREL\\\\Imagens\\$picture"
+    # Pictures of every code a screen can show: LORMETRA.SDF's products and junctions (junc and
+    # junc2 show the junction codes they list), luminaria's four lights, and this code.
+    for code in $(sqlite3 LORMETRA.SDF "SELECT CODIGO FROM PRODUTOS UNION SELECT CODIGO FROM JUNC") \
+        DP040 DP041 DP042 DP043 "$2"; do
+      for picture in "${code}a.jpg" "$code.jpg" int.jpg ext.jpg; do
+        for name in "C:\\NORMEREL\\Imagens\\$picture" "C:\\NORMEREL\\\\Imagens\\$picture"; do
+          [ -e "$name" ] || cp placeholder.jpg "$name"
+        done
+      done
     done
   fi
   # Cargas reads config.dpc: one file with CONFIG.dpc on Windows, whose names ignore case (MONO_IOMAP does not).
@@ -72,9 +78,10 @@ case "$1" in
   *) echo "usage: $0 NORMEREL|Cargas|Eletrodutos SCREEN [CODE]" >&2; exit 2 ;;
 esac
 code=${3-}
-answers="resp.dpc resp2.dpc cancela.cfg pause.cfg resposta.cfg espera.cfg xey.cfg config.dpc"
+answers="resp.dpc resp2.dpc cancela.cfg pause.cfg resposta.cfg espera.cfg xey.cfg config.dpc leitos.dpc"
 cd "$dir"
-rm -f ${answers/xey.cfg/} CONFIG.dpc
+# junc and junc2 keep their listed codes in cod1.dpc ... cod4.dpc.
+rm -f ${answers/xey.cfg/} CONFIG.dpc cod1.dpc cod2.dpc cod3.dpc cod4.dpc
 # xey reads the width that eletrocalha left in xey.cfg.
 [ "$2" = xey ] || rm -f xey.cfg
 printf '%s\r\n' "$2" > form.cfg

@@ -66,14 +66,14 @@ Public Class AcessoriosTests
     End Sub
 
     <Theory>
-    <InlineData("junc", "50", "ELETROCALHA", "DP740", "Junção de eletrocalha")>
-    <InlineData("junc", "150", "LEITO", "DP844", "Junção de leito")>
-    <InlineData("junc2", "100", "ELETROCALHA", "DP740", "Junção de eletrocalha")>
-    <InlineData("junc2", "75", "LEITO", "DP844", "Junção de leito")>
-    Public Sub JuncAnswersTheFirstPieceOfFlangeAndType(screen As String, aba As String, tipo As String, code As String, title As String)
+    <InlineData("junc", "DP741", "50", "ELETROCALHA", "DP740", "Junção de eletrocalha")>
+    <InlineData("junc", "DP852", "150", "LEITO", "DP844", "Junção de leito")>
+    <InlineData("junc2", "DP741", "100", "ELETROCALHA", "DP740", "Junção de eletrocalha")>
+    <InlineData("junc2", "DP800", "60", "LEITO", "DP844", "Junção de leito")>
+    Public Sub JuncAnswersTheFirstPieceOfFlangeAndType(screen As String, config As String, aba As String, tipo As String, code As String, title As String)
         LeaveJunction(aba, tipo)
         Dim caption As String = Nothing
-        Run(New NORMEREL.Form1, screen, code,
+        Run(New NORMEREL.Form1, screen, config,
             Sub(s)
                 caption = s.Text
                 Press(s, "Button1")
@@ -105,8 +105,7 @@ Public Class AcessoriosTests
 
     <Fact>
     Public Sub LuminariaAnswersTheCodeOfTheChosenLight()
-        LayOut("DP040")
-        Run(New NORMEREL.Form1, "luminaria", "DP042",
+        Run(New NORMEREL.Form1, "luminaria", "DP040",
             Sub(s)
                 Find(Of ComboBox)(s, "escolha").SelectedIndex = 2
                 Press(s, "Button1")

@@ -11,7 +11,7 @@ Public Module Host
     ' LORMETRA.SDF as the build made it, read before any test runs a screen that stores defaults.
     Private ReadOnly BuiltData As Byte() = File.ReadAllBytes(Path.Combine(Folder, "LORMETRA.SDF"))
 
-    Private ReadOnly AnswerFiles As String() = {"resp.dpc", "resp2.dpc", "cancela.cfg", "pause.cfg", "resposta.cfg", "espera.cfg", "xey.cfg", "config.dpc"}
+    Private ReadOnly AnswerFiles As String() = {"resp.dpc", "resp2.dpc", "cancela.cfg", "pause.cfg", "resposta.cfg", "espera.cfg", "xey.cfg", "config.dpc", "leitos.dpc"}
 
     ' Runs start until it closes; act gets the screen it opened. Returns that screen, or Nothing when
     ' start opened none (it is then closed here).
