@@ -1,4 +1,5 @@
 Imports System.Data.SqlServerCe
+Imports System.IO
 
 ''' <summary>
 ''' Shows the allowed evenly spread load of one profile type for five support spacings, read from
@@ -15,8 +16,13 @@ Public Class Perfilados
         Dim dtset As DataSet
         Dim dta As SqlCeDataAdapter
 
-        ' DP502 / DP504 / DP506 / DP510
-        tipo = "DP502"
+        Dim path As String = Application.StartupPath & "\config.dpc"
+        If File.Exists(path) Then
+            Dim reader As New StreamReader(path)
+            ' Only the first line of config.dpc is used: DP502 / DP504 / DP506 / DP510
+            tipo = reader.ReadLine()
+            reader.Close()
+        End If
         ' Each case sets the five spacing headers above Txt1 to Txt5. An unmatched tipo keeps the
         ' designer texts, which are empty except Lb5.
         Select Case tipo
