@@ -1,7 +1,7 @@
 -- Cargas.SDF for 001_Cargas: the SQLite file the SqlServerCe stand-in opens, made at build time by
 -- `sqlite3 Cargas.SDF < Cargas.sql`. Tables and columns are those the SQL and the data bindings of
 -- 001_Cargas/src/*.vb name. The rows are a sample load table: every type the screens choose (the
--- config.dpc codes of Form2 and the cases of Geral, DP806-500 included) with every width their
+-- config.dpc codes of Form2 and the cases of Geral) with every width their
 -- combos offer, two rails, flanges, sizes and gauges each. col1..col5 are the loads (kg) for the
 -- five support spacings the screens head the columns with; peso is the weight (kg).
 
@@ -21,7 +21,7 @@ FROM (VALUES ('DP800','LEITO LEVE',1.0),('DP802-200','LEITO SEMIPESADO',1.6),
   ('DP803-200','LEITO SEMIPESADO',1.9),('DP803-250','LEITO SEMIPESADO',2.1),
   ('DP803-500','LEITO SEMIPESADO',2.5),('DP804-200','LEITO PESADO',2.6),('DP804-250','LEITO PESADO',2.8),
   ('DP804-500','LEITO PESADO',3.2),('DP805-250','LEITO SUPER PESADO',3.6),
-  ('DP805-500','LEITO SUPER PESADO',4.0),('DP806-500','LEITO SUPER PESADO',4.4)) t,
+  ('DP805-500','LEITO SUPER PESADO',4.0)) t,
  (VALUES (200),(300),(400),(500),(600),(700),(800),(900),(1000),(1200)) l,
  (VALUES (1,'#14','#16',1.0),(2,'#12','#14',1.3)) g
 ORDER BY t.column1, l.column1, g.column1;

@@ -136,7 +136,7 @@ Public Class Geral
             Case 9
                 LeitosTipo = "DP805-250"
             Case 10
-                LeitosTipo = "DP806-500"
+                LeitosTipo = "DP805-500"
         End Select
         ' After a pick, the combo goes behind the text box so the description shows in full. A
         ' mouse-up on the text box brings the combo forward again.

@@ -43,7 +43,7 @@ Public Class CargasTests
     End Sub
 
     <Fact>
-    Public Sub PerfiladosShowsTheDP502RowOfTheChosenSizeAndGauge()
+    Public Sub PerfiladosShowsTheRowOfTheChosenTypeSizeAndGauge()
         Dim row As String() = Nothing
         Run(New Cargas.Form1, "Perfilados", "DP510",
             Sub(s)
@@ -52,15 +52,15 @@ Public Class CargasTests
                 row = Shown(s, "LbDescr", "Lb1", "Lb5", "Txt1", "Txt2", "Txt3", "Txt4", "Txt5")
                 Press(s, "BtOK")
             End Sub)
-        Assert.Equal({"PERFILADO 41x41 CHAPA #18 - DP502", "1 M", "3 M", "195", "86", "48", "31", "21"}, row)
+        Assert.Equal({"PERFILADO 41x82 CHAPA #18 - DP510", "500 mm", "1500 mm", "624", "277", "156", "99", "69"}, row)
     End Sub
 
     ' Each button of the chooser writes its list's type to config.dpc and opens that table, which
-    ' reads it (Perfilados keeps DP502) and shows its first row.
+    ' reads it and shows its first row.
     <Theory>
     <InlineData("Button1", "CbLeitos", 7, "DP804-200", "Leitos", "LEITO PESADO DP804-200", "977")>
     <InlineData("Button2", "CbEletroCalhas", 3, "DP702", "EletroCalhas", "ELETROCALHA PERFURADA S/ VIROLA - REF. DP702 / ABA 50 MM", "81")>
-    <InlineData("Button3", "CbPerfilados", 3, "DP510", "Perfilados", "PERFILADO 38x38 CHAPA #18 - DP502", "120")>
+    <InlineData("Button3", "CbPerfilados", 3, "DP510", "Perfilados", "PERFILADO 38x76 CHAPA #18 - DP510", "420")>
     Public Sub Form2OpensTheChosenTableWithItsType(button As String, list As String, index As Integer, tipo As String, screen As String, descr As String, load As String)
         Dim table As Form = Nothing, shown As String() = Nothing
         Dim onIdle As EventHandler =
@@ -93,7 +93,7 @@ Public Class CargasTests
             Sub(s)
                 opened = Shown(s, "LeitosTxt1", "EletroCalhasTxt1", "PerfiladosCbChapa", "PerfiladosTxt1")
                 ' A new type alone, the width staying at the first, refills the rails and values.
-                leitos = Shown(Choose(s, "LeitosDescr", 9), "LeitosTxtDescr", "LeitosTxtPeso", "LeitosTxt1", "LeitosTxt5")
+                leitos = Shown(Choose(s, "LeitosDescr", 10), "LeitosTxtDescr", "LeitosTxtPeso", "LeitosTxt1", "LeitosTxt5")
                 leitosWidth = Shown(Choose(Choose(s, "LeitosCbLargura", 1), "LeitosCbLongarina", 1), "LeitosTxtTraves", "LeitosTxtPeso", "LeitosTxt1", "LeitosTxt5")
                 Choose(s, "EletroCalhasDescr", 5)
                 Choose(s, "EletroCalhasCbLargura", 9)
@@ -104,8 +104,8 @@ Public Class CargasTests
                 Press(s, "BtOK")
             End Sub)
         Assert.Equal({"376", "90", "#18", "120"}, opened)
-        Assert.Equal({"LEITO SUPER PESADO - DP805-250", "20.2", "1353", "148"}, leitos)
-        Assert.Equal({"#14", "30", "1797", "197"}, leitosWidth)
+        Assert.Equal({"LEITO SUPER PESADO - DP805-500", "22.4", "1504", "165"}, leitos)
+        Assert.Equal({"#14", "33.3", "1996", "219"}, leitosWidth)
         Assert.Equal({"ELETROCALHA PERFURADA COM VIROLA - DP703E", "54.5", "400", "60"}, eletro)
         Assert.Equal({"500 mm", "#18", "480", "53"}, perfil)
     End Sub
