@@ -3,7 +3,7 @@ Public Class Form1
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Only the first line of form.cfg is read, and it must exactly match one of the two
-        ' dialog class names. A missing or empty file, or any other name, leaves this form open.
+        ' dialogs' ASCII keys. A missing or empty file, or any other name, leaves this form open.
         Dim sFile As String
         sFile = Application.StartupPath & "\form.cfg"
 
@@ -14,11 +14,11 @@ Public Class Form1
             sr.Close()
 
             Select Case sName
-                Case "Conexões"
+                Case "conexoes"
                     Dim conexoes As New Conexões
                     conexoes.ShowDialog()
                     Me.Close()
-                Case "ConexõesCaixas"
+                Case "conexoescaixas"
                     Dim caixas As New ConexõesCaixas
                     caixas.ShowDialog()
                     Me.Close()

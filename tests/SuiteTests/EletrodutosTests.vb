@@ -9,7 +9,7 @@ Public Class EletrodutosTests
 
     <Fact>
     Public Sub ConexoesOkAnswersTheChosenReducer()
-        Run(New Eletrodutos.Form1, "Conexões", "DP011",
+        Run(New Eletrodutos.Form1, "conexoes", "DP011",
             Sub(s)
                 Find(Of ListBox)(s, "LbMedida1").SelectedIndex = 4
                 Find(Of ListBox)(s, "LbMedida2").SelectedIndex = 2
@@ -23,7 +23,7 @@ Public Class EletrodutosTests
 
     <Fact>
     Public Sub ConexoesCaixasOkAnswersTheChosenBoxAndCover()
-        Run(New Eletrodutos.Form1, "ConexõesCaixas", "DP020",
+        Run(New Eletrodutos.Form1, "conexoescaixas", "DP020",
             Sub(s)
                 Find(Of ListBox)(s, "LbMedida1").SelectedIndex = 4
                 Find(Of ComboBox)(s, "CbTipo").SelectedIndex = 3
@@ -37,7 +37,7 @@ Public Class EletrodutosTests
 
     <Fact>
     Public Sub CancelAnswersCancelOnly()
-        For Each screenName In {"Conexões", "ConexõesCaixas"}
+        For Each screenName In {"conexoes", "conexoescaixas"}
             Run(New Eletrodutos.Form1, screenName, "DP011", Sub(s) Press(s, "Button2"))
             Assert.Equal({"1"}, Answer("cancela.cfg"))
             Assert.Equal({"1"}, Answer("espera.cfg"))
@@ -48,7 +48,7 @@ Public Class EletrodutosTests
     <Fact>
     Public Sub ConexoesSizesAndTypesFollowTheCode()
         Dim reducers As String() = Nothing
-        Dim s = Run(New Eletrodutos.Form1, "Conexões", "DP011",
+        Dim s = Run(New Eletrodutos.Form1, "conexoes", "DP011",
             Sub(f)
                 Find(Of ListBox)(f, "LbMedida1").SelectedIndex = 3
                 If Find(Of ListBox)(f, "LbMedida2").Visible Then reducers = Items(f, "LbMedida2")
@@ -59,7 +59,7 @@ Public Class EletrodutosTests
         Assert.Equal({"1 1/2", "1/2", "Bucha de Redução em AL. com rosca NPT"}, Answer("resposta.cfg"))
 
         Dim second As Boolean = True
-        s = Run(New Eletrodutos.Form1, "Conexões", "DP014",
+        s = Run(New Eletrodutos.Form1, "conexoes", "DP014",
             Sub(f)
                 second = Find(Of ListBox)(f, "LbMedida2").Visible
                 Find(Of ListBox)(f, "LbMedida1").SelectedIndex = 2
@@ -70,7 +70,7 @@ Public Class EletrodutosTests
         Assert.Equal({"1/2", "3/4", "1"}, Items(s, "LbMedida1"))
         Assert.Equal({"1", "", "Eletroduto PVC"}, Answer("resposta.cfg"))
 
-        s = Run(New Eletrodutos.Form1, "Conexões", "DP012", Sub(f) Press(f, "Button1"))
+        s = Run(New Eletrodutos.Form1, "conexoes", "DP012", Sub(f) Press(f, "Button1"))
         Assert.Equal({"1/2", "3/4", "1", "1 1/4", "1 1/2", "2", "2 1/2", "3", "4"}, Items(s, "LbMedida1"))
         Assert.Equal({"1/2", "", "Eletroduto Galv. Fogo RR NBR5597 NPT"}, Answer("resposta.cfg"))
     End Sub
@@ -78,7 +78,7 @@ Public Class EletrodutosTests
     <Fact>
     Public Sub CaixasOfDP018HaveOneSizeAndNoCoverList()
         Dim cover As Boolean = True
-        Dim s = Run(New Eletrodutos.Form1, "ConexõesCaixas", "DP018",
+        Dim s = Run(New Eletrodutos.Form1, "conexoescaixas", "DP018",
             Sub(f)
                 cover = Find(Of ComboBox)(f, "CbTampa").Visible
                 Press(f, "Button1")
