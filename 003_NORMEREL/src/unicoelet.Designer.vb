@@ -85,7 +85,7 @@ Partial Class unicoelet
         '
         Me.acab.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.acab.FormattingEnabled = True
-        Me.acab.Items.AddRange(New Object() {"PZ - Pré-Zincado à fogo", "GE - Galvanizado Eletrolítico", "GF - Galvanizado à fogo", "PT - Pintura Eletrostática à pó", "NA - Natural", "AI - Aço Inox", "AL - Alumínio"})
+        Me.acab.Items.AddRange(New Object() {"PZ - Pré-Zincado à fogo", "GE - Galvanizado Eletrolítico", "GF - Galvanizado à fogo", "PT - Pintura Eletrostática à pó", "AI - Aço Inox", "AL - Alumínio"})
         Me.acab.Location = New System.Drawing.Point(96, 235)
         Me.acab.Name = "acab"
         Me.acab.Size = New System.Drawing.Size(237, 24)

@@ -227,23 +227,26 @@ Public Class EletrocalhaTests
             End Sub)
     End Sub
 
+    ' unicoelet stores its sheet and finish in Padrao's eletrocalha row: eletrocalha then shows them.
     <Fact>
-    Public Sub UnicoeletAnswersTheCodeSheetAndFinishAndStoresThem()
+    Public Sub UnicoeletAnswersTheCodeSheetAndFinishAndStoresThemForEletrocalha()
+        Dim finish As String = Nothing
         Run(New NORMEREL.Form1, "unicoelet", "DP750",
             Sub(s)
                 Assert.Equal("Emenda interna para eletrocalha", s.Controls.Find("Descr", True)(0).Text)
                 Assert.Equal({"#18", GF}, {Combo(s, "chapa").Text, Combo(s, "acab").Text})
                 Choose(s, "chapa", "#14")
-                Choose(s, "acab", "AL - Alumínio")
+                Combo(s, "acab").SelectedIndex = 4
+                finish = Combo(s, "acab").Text
                 Press(s, "Button1")
             End Sub)
-        Assert.Equal({"DP750", "#14", "AL - Alumínio"}, Answer("resp2.dpc"))
+        Assert.Equal({"DP750", "#14", finish}, Answer("resp2.dpc"))
         Assert.Equal({"OK"}, Answer("resp.dpc"))
         AssertOk()
 
-        Run(New NORMEREL.Form1, "unicoelet", "DP750",
+        Run(New NORMEREL.Form1, "eletrocalha", "DP700",
             Sub(s)
-                Assert.Equal({"#14", "AL - Alumínio"}, {Combo(s, "chapa").Text, Combo(s, "acab").Text})
+                Assert.Equal({"#14", finish}, {Combo(s, "chapa").Text, Combo(s, "acab").Text})
                 s.Close()
             End Sub)
     End Sub
