@@ -42,6 +42,7 @@ Partial Class detalhes
         '
         'detalhe
         '
+        Me.detalhe.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.detalhe.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.detalhe.FormattingEnabled = True
         Me.detalhe.Location = New System.Drawing.Point(25, 36)

@@ -225,12 +225,15 @@ Public Class AcessoriosTests
         Assert.Equal({"1"}, Answer("espera.cfg"))
     End Sub
 
+    ' The detail is chosen with the keyboard, as a user does (Down to the second one, Return); OK once
+    ' the Return is in.
     <Fact>
     Public Sub DetalhesAnswersTheBlockOfTheChosenDetail()
         Run(New NORMEREL.Form1, "detalhes", "DP900",
             Sub(s)
-                Find(Of ComboBox)(s, "detalhe").SelectedIndex = 1
-                Press(s, "Button1")
+                AddHandler Combo(s, "detalhe").KeyUp, Sub(sender, e) If e.KeyCode = Keys.Return Then Press(s, "Button1")
+                Combo(s, "detalhe").Focus()
+                Process.Start("xdotool", String.Format("windowfocus --sync {0} key Down Return", s.Handle)).WaitForExit()
             End Sub)
         Assert.Equal({"det_suspensao"}, Answer("resp2.dpc"))
         Assert.Equal({"OK"}, Answer("resp.dpc"))
