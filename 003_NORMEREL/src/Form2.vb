@@ -18,7 +18,11 @@ Public Class Form2
         Me.Close()
     End Sub
 
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Me.Close()
+    End Sub
+
     Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        TabControl1.TabIndex = 2
+        TabControl1.SelectedIndex = 2
     End Sub
 End Class

@@ -241,9 +241,16 @@ Public Class AcessoriosTests
         Assert.Equal({"1"}, Answer("pause.cfg"))
     End Sub
 
-    <Fact>
-    Public Sub Form2OpensAndClosesWithoutAnswers()
-        Assert.NotNull(Run(New NORMEREL.Form1, "Form2", "DP900", Sub(s) Press(s, "Button1")))
+    ' Form2 opens on the Leitos tab; OK and Cancelar close it.
+    <Theory>
+    <InlineData("Button1")>
+    <InlineData("Button2")>
+    Public Sub Form2OpensOnLeitosAndClosesWithoutAnswers(button As String)
+        Assert.NotNull(Run(New NORMEREL.Form1, "Form2", "DP900",
+            Sub(s)
+                Assert.Equal("Leitos", Find(Of TabControl)(s, "TabControl1").SelectedTab.Text)
+                Press(s, button)
+            End Sub))
         Assert.Null(Answer("cancela.cfg"))
         Assert.Null(Answer("resp.dpc"))
     End Sub
