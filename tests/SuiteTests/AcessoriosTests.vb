@@ -224,12 +224,15 @@ Public Class AcessoriosTests
         Assert.Equal({"1"}, Answer("espera.cfg"))
     End Sub
 
+    ' The detail is chosen with the keyboard, as a user does (Down to the second one, Return); OK once
+    ' the Return is in.
     <Fact>
     Public Sub DetalhesAnswersTheBlockOfTheChosenDetail()
         Run(New NORMEREL.Form1, "detalhes", "DP900",
             Sub(s)
-                Find(Of ComboBox)(s, "detalhe").SelectedIndex = 1
-                Press(s, "Button1")
+                AddHandler Combo(s, "detalhe").KeyUp, Sub(sender, e) If e.KeyCode = Keys.Return Then Press(s, "Button1")
+                Combo(s, "detalhe").Focus()
+                Process.Start("xdotool", String.Format("windowfocus --sync {0} key Down Return", s.Handle)).WaitForExit()
             End Sub)
         Assert.Equal({"det_suspensao"}, Answer("resp2.dpc"))
         Assert.Equal({"OK"}, Answer("resp.dpc"))
@@ -237,9 +240,16 @@ Public Class AcessoriosTests
         Assert.Equal({"1"}, Answer("pause.cfg"))
     End Sub
 
-    <Fact>
-    Public Sub Form2OpensAndClosesWithoutAnswers()
-        Assert.NotNull(Run(New NORMEREL.Form1, "Form2", "DP900", Sub(s) Press(s, "Button1")))
+    ' Form2 opens on the Leitos tab; OK and Cancelar close it.
+    <Theory>
+    <InlineData("Button1")>
+    <InlineData("Button2")>
+    Public Sub Form2OpensOnLeitosAndClosesWithoutAnswers(button As String)
+        Assert.NotNull(Run(New NORMEREL.Form1, "Form2", "DP900",
+            Sub(s)
+                Assert.Equal("Leitos", Find(Of TabControl)(s, "TabControl1").SelectedTab.Text)
+                Press(s, button)
+            End Sub))
         Assert.Null(Answer("cancela.cfg"))
         Assert.Null(Answer("resp.dpc"))
     End Sub
