@@ -22,12 +22,14 @@ layout() {
     # The files path ends in a backslash, and the code joins it with "\Imagens\" or "Imagens\".
     # Pictures of every code a screen can show: LORMETRA.SDF's products and junctions (junc and
     # junc2 show the junction codes they list), luminaria's four lights, and this code.
+    pictures="int.jpg ext.jpg"
     for code in $(sqlite3 LORMETRA.SDF "SELECT CODIGO FROM PRODUTOS UNION SELECT CODIGO FROM JUNC") \
         DP040 DP041 DP042 DP043 "$2"; do
-      for picture in "${code}a.jpg" "$code.jpg" int.jpg ext.jpg; do
-        for name in "C:\\NORMEREL\\Imagens\\$picture" "C:\\NORMEREL\\\\Imagens\\$picture"; do
-          [ -e "$name" ] || cp placeholder.jpg "$name"
-        done
+      pictures+=" ${code}a.jpg $code.jpg"
+    done
+    for picture in $pictures; do
+      for name in "C:\\NORMEREL\\Imagens\\$picture" "C:\\NORMEREL\\\\Imagens\\$picture"; do
+        [ -e "$name" ] || cp placeholder.jpg "$name"
       done
     done
   fi
