@@ -287,6 +287,10 @@ Public Class Geral
                 Me.Size = New Size(611, 224)
                 PerfiladosDescr.SelectedIndex = 1
                 PerfiladosDescr.SelectedIndex = 0
+            Case "Leitos"
+                Me.Size = New Size(773, 224)
+                LeitosDescr.SelectedIndex = 1
+                LeitosDescr.SelectedIndex = 0
             Case Else
                 Me.Size = New Size(773, 224)
                 EletroCalhasDescr.SelectedIndex = 1
@@ -356,7 +360,7 @@ Public Class Geral
             .ValueMember = "medidas"
             .DataSource = (Ds.Tables("perfilados").DefaultView)
         End With
-        If flag = "1 then" Then
+        If flag = "1" Then
             PerfiladosCbMedidas.SelectedIndex = 0
             PerfiladosCbChapa.SelectedIndex = 0
         End If
