@@ -41,7 +41,9 @@ Public Class Leitos
         lts = Nothing
         ' This raises CbLongarina_SelectedIndexChanged, which fills the description and load
         ' fields for the chosen rail.
-        CbLongarina.SelectedIndex = 0
+        If CbLongarina.Items.Count > 0 Then
+            CbLongarina.SelectedIndex = 0
+        End If
     End Sub
 
     Private Sub CbLongarina_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CbLongarina.SelectedIndexChanged
