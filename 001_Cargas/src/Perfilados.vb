@@ -106,7 +106,7 @@ Public Class Perfilados
         ' Adding a second binding to the same property throws, so the old binding is removed first
         ' on every size change.
         LbDescr.DataBindings.Clear()
-        LbDescr.DataBindings.Add("Text", dtset, "perfilados.descr")
+        LbDescr.DataBindings.Add("Text", dtset.Tables("perfilados").DefaultView, "descr")
     End Sub
 
     Private Sub CbChapa_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CbChapa.SelectedIndexChanged

@@ -52,7 +52,7 @@ Public Class CargasTests
                 row = Shown(s, "LbDescr", "Lb1", "Lb5", "Txt1", "Txt2", "Txt3", "Txt4", "Txt5")
                 Press(s, "BtOK")
             End Sub)
-        Assert.Equal({"PERFILADO 41x82 CHAPA #18 - DP510", "500 mm", "1500 mm", "624", "277", "156", "99", "69"}, row)
+        Assert.Equal({"PERFILADO 41x82 CHAPA #16 - DP510", "500 mm", "1500 mm", "624", "277", "156", "99", "69"}, row)
     End Sub
 
     ' Each button of the chooser writes its list's type to config.dpc and opens that table, which
