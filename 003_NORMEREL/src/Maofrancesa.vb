@@ -9,10 +9,10 @@ Public Class maofrancesa
     Dim codigo, compr As String
 
     ''' <summary>
-    ''' Looks up FLEXA again for the length in aba at the time of the click. If no row matches,
-    ''' setting SelectedIndex = 0 throws.
+    ''' Looks up FLEXA again for the length the user has just chosen in aba. If no row matches,
+    ''' FLEXA is left empty.
     ''' </summary>
-    Private Sub aba_click(sender As Object, e As EventArgs) Handles aba.Click
+    Private Sub aba_click(sender As Object, e As EventArgs) Handles aba.SelectionChangeCommitted
         codigo = "DP748"
         Dim sql As String
 
@@ -23,7 +23,7 @@ Public Class maofrancesa
         ds = New DataSet
         Dim da As New SqlCeDataAdapter(sql.ToString, connect)
         da.SelectCommand.Parameters.AddWithValue("@codigo", codigo)
-        da.SelectCommand.Parameters.AddWithValue("@aba", aba.Text)
+        da.SelectCommand.Parameters.AddWithValue("@aba", aba.GetItemText(aba.SelectedItem))
 
         connect.Open()
         da.Fill(ds, "DPABAS")
@@ -34,7 +34,7 @@ Public Class maofrancesa
             .DisplayMember = "FLEXA"
             .ValueMember = "FLEXA"
         End With
-        ListBox1.SelectedIndex = 0
+        If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = 0
 
         flexa.Text = ListBox1.Text
 
@@ -164,6 +164,7 @@ Public Class maofrancesa
         Else
             aba.SelectedIndex = 0
         End If
+        flexa.Text = ListBox1.Text
 
     End Sub
 
