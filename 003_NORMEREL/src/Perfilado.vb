@@ -352,9 +352,11 @@ Public Class perfilado
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         If codigo = "DP508" Or codigo = "DP509" Or codigo = "DP510" Or codigo = "DP511" Then
-            ' compr must hold a whole number, or CInt throws InvalidCastException. For example,
+            ' A compr that is not a number shows a message and keeps the dialog open. For example,
             ' 6000 passes, while 6001 shows the message and keeps the dialog open.
-            If CInt(compr.Text) > 6000 Then
+            If Not IsNumeric(compr.Text) Then
+                MsgBox("Comprimento inválido.")
+            ElseIf CInt(compr.Text) > 6000 Then
                 MsgBox("Para Perfilados Conjugados o limite de comprimento é de 6000 mm.")
             ElseIf CheckBox1.Checked = True Then
                 MsgBox("Opção de comprimento no projeto Inválida para Perfilados Conjugados.")
@@ -420,14 +422,14 @@ Public Class perfilado
                 comm5 = New SqlCeCommand(cmd5, conn5)
                 comm5.Parameters.AddWithValue("@chapa", chapa.Text)
                 comm5.Parameters.AddWithValue("@acabamento", acab.Text)
-                ' resptampa is set only when CheckBox2 changes state. If it never changed in this
-                ' dialog, the tampa column is saved as an empty string.
-                comm5.Parameters.AddWithValue("@tampa", If(resptampa, String.Empty))
+                ' The tampa column is saved from the current state of CheckBox2.
+                comm5.Parameters.AddWithValue("@tampa", If(CheckBox2.Checked, "1", "0"))
                 comm5.Parameters.AddWithValue("@tipotampa", tampa.Text)
                 If conn5.State = ConnectionState.Closed Then
                     conn5.Open()
                 End If
                 comm5.ExecuteNonQuery()
+                conn5.Dispose()
 
                 Close()
             End If
@@ -487,12 +489,13 @@ Public Class perfilado
             comm5 = New SqlCeCommand(cmd5, conn5)
             comm5.Parameters.AddWithValue("@chapa", chapa.Text)
             comm5.Parameters.AddWithValue("@acabamento", acab.Text)
-            comm5.Parameters.AddWithValue("@tampa", If(resptampa, String.Empty))
+            comm5.Parameters.AddWithValue("@tampa", If(CheckBox2.Checked, "1", "0"))
             comm5.Parameters.AddWithValue("@tipotampa", tampa.Text)
             If conn5.State = ConnectionState.Closed Then
                 conn5.Open()
             End If
             comm5.ExecuteNonQuery()
+            conn5.Dispose()
 
             Close()
 
@@ -516,7 +519,7 @@ Public Class perfilado
     End Sub
 
     ''' <summary>
-    ''' resptampa mirrors CheckBox2 as "1" or "0" for the tampa column of Padrao.
+    ''' resptampa mirrors CheckBox2 as "1" or "0".
     ''' </summary>
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
 
