@@ -261,6 +261,9 @@ Public Class UnicoTala
         End If
 
         sqlcmd.ExecuteNonQuery()
+        sqlcmd.Dispose()
+        conn.Close()
+        conn.Dispose()
 
 
         Dim arquivoNomeCompleto As Object
