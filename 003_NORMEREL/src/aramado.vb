@@ -340,6 +340,7 @@ Public Class aramado
             conLormetra.Open()
         End If
         cmd3.ExecuteNonQuery()
+        conLormetra.Close()
         Me.Close()
 
     End Sub
