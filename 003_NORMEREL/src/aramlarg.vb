@@ -328,6 +328,7 @@ Public Class aramlarg
         SqlCommand1.Parameters.AddWithValue("@largura", larg.Text)
         If SQLConnectionDAO.State = ConnectionState.Closed Then SQLConnectionDAO.Open()
         SqlCommand1.ExecuteNonQuery()
+        SQLConnectionDAO.Close()
 
         Me.Close()
     End Sub
