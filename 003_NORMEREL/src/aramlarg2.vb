@@ -81,7 +81,9 @@ Public Class aramlarg2
             sr.Close()
         End If
 
-        PictureBox1.Image = Image.FromFile(caminho_files & "\Imagens\" & codigo & "a.jpg")
+        Using img As Image = Image.FromFile(caminho_files & "\Imagens\" & codigo & "a.jpg")
+            PictureBox1.Image = New Bitmap(img)
+        End Using
 
         Dim data_string4 As String
         data_string4 = "data source=" & Application.StartupPath & "\LORMETRA.SDF"
@@ -349,10 +351,15 @@ Public Class aramlarg2
         sqlupper.Parameters.AddWithValue("@aba", aba.Text)
         sqlupper.Parameters.AddWithValue("@largura", larg.Text)
         sqlupper.Parameters.AddWithValue("@largura2", larg2.Text)
-        If conn.State = ConnectionState.Closed Then
-            conn.Open()
-        End If
-        sqlupper.ExecuteNonQuery()
+        Try
+            If conn.State = ConnectionState.Closed Then
+                conn.Open()
+            End If
+            sqlupper.ExecuteNonQuery()
+        Finally
+            sqlupper.Dispose()
+            conn.Dispose()
+        End Try
         Me.Close()
 
     End Sub
@@ -374,5 +381,11 @@ Public Class aramlarg2
         '=============================================================================================================
 
         Me.Close()
+    End Sub
+
+    Private Sub aramlarg2_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        Dim img As Image = PictureBox1.Image
+        PictureBox1.Image = Nothing
+        If img IsNot Nothing Then img.Dispose()
     End Sub
 End Class
