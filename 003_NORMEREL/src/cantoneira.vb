@@ -15,7 +15,7 @@ Public Class cantoneira
         Select Case larg
             Case "1"
                 ListBox2.Items.Add("3/16""")
-                ListBox2.Items.Add("1/2""")
+                ListBox2.Items.Add("1/4""")
             Case "1 1/4"
                 ListBox2.Items.Add("3/16""")
                 ListBox2.Items.Add("1/4""")
