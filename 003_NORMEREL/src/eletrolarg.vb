@@ -13,7 +13,7 @@ Public Class eletrolarg
     Dim tpaba As String
     ''' <summary>
     ''' Holds "0" or "1", but only after CheckBox1_CheckedChanged has run. Until the box changes
-    ''' state it stays Nothing, and the update then stores "" as perfurado.
+    ''' state it stays Nothing; the update takes perfurado from CheckBox1.Checked.
     ''' </summary>
     Dim respcheck As String
 
@@ -98,7 +98,9 @@ Public Class eletrolarg
             caminho_files = _testeArquivo.ReadLine 'faz a leitura da saida de arquivos-teste 
             _testeArquivo.Close()
         End If
-        PictureBox1.Image = Image.FromFile(caminho_files & "\Imagens\" & codigo & "a.jpg")
+        Using img As Image = Image.FromFile(caminho_files & "\Imagens\" & codigo & "a.jpg")
+            PictureBox1.Image = New Bitmap(img)
+        End Using
         CheckBox1.Checked = False
 
 
@@ -353,13 +355,16 @@ Public Class eletrolarg
         Dim cmd As New SqlCeCommand(sqlStr, conn)
         cmd.Parameters.AddWithValue("@chapa", If(chapa.Text, ""))
         cmd.Parameters.AddWithValue("@acabamento", If(acab.Text, ""))
-        cmd.Parameters.AddWithValue("@perfurado", If(respcheck, ""))
+        cmd.Parameters.AddWithValue("@perfurado", If(CheckBox1.Checked, "1", "0"))
         cmd.Parameters.AddWithValue("@aba", If(aba.Text, ""))
         cmd.Parameters.AddWithValue("@largura", If(larg.Text, ""))
         If conn.State = ConnectionState.Closed Then
             conn.Open()
         End If
         cmd.ExecuteNonQuery() 'Nos comando UPDATE, Create e Delete
+        cmd.Dispose()
+        conn.Close()
+        conn.Dispose()
         Me.Close()
 
     End Sub
