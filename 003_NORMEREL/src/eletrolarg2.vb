@@ -441,10 +441,14 @@ Public Class eletrolarg2
         cmd.Parameters.AddWithValue("@largura2", larg2.Text)
 
 
-        If Com13.State = ConnectionState.Closed Then
-            Com13.Open()
-        End If
-        cmd.ExecuteNonQuery()
+        Try
+            If Com13.State = ConnectionState.Closed Then
+                Com13.Open()
+            End If
+            cmd.ExecuteNonQuery()
+        Finally
+            Com13.Dispose()
+        End Try
         Me.Close()
     End Sub
 
