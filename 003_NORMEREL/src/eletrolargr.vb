@@ -342,10 +342,14 @@ Public Class eletrolargr
         cmd2.Parameters.AddWithValue("@perfurado", Me.ncheck.Text)
         cmd2.Parameters.AddWithValue("@aba", Me.aba.Text)
         cmd2.Parameters.AddWithValue("@largura", Me.larg.Text)
-        If conn2.State = ConnectionState.Closed Then
-            conn2.Open()
-        End If
-        cmd2.ExecuteNonQuery()
+        Try
+            If conn2.State = ConnectionState.Closed Then
+                conn2.Open()
+            End If
+            cmd2.ExecuteNonQuery()
+        Finally
+            conn2.Close()
+        End Try
         Me.Close()
 
     End Sub
