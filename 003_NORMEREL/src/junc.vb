@@ -57,6 +57,7 @@ Public Class junc
         If CheckBox1.Checked = True Then
             ' The picture path is the files folder, then "\Imagens\", then the code and "a.jpg".
             ' Code P10 gives "<files>\Imagens\P10a.jpg".
+            If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
             PictureBox1.Image = Image.FromFile(caminho_files + "\Imagens\" + codigo + "a.jpg")
 
             Dim File = My.Application.Info.DirectoryPath & "\resp2.dpc"
@@ -109,6 +110,7 @@ Public Class junc
         End If
 
         If CheckBox2.Checked = True Then
+            If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
             PictureBox1.Image = Image.FromFile(caminho_files + "\Imagens\" + codigo + "a.jpg")
 
             Dim File = My.Application.Info.DirectoryPath & "\resp2.dpc"
@@ -203,7 +205,7 @@ Public Class junc
             .DisplayMember = "CODIGO"
             .ValueMember = "CODIGO"
         End With
-        cod2.SelectedIndex = 0
+        cod2.SelectedIndex = Math.Min(1, cod2.Items.Count - 1)
         codigo2 = cod2.Text
 
         CheckBox2.Text = codigo2 + "-" + descr.Text
