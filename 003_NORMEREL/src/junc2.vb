@@ -52,7 +52,9 @@ Public Class junc2
         If CheckBox1.Checked = True Then
             ' The picture path is <files path>\Imagens\<code>a.jpg. For example, "D:\Dados" and
             ' "DP740" give "D:\Dados\Imagens\DP740a.jpg". A missing picture throws.
+            Dim anterior As Image = PictureBox1.Image
             PictureBox1.Image = Image.FromFile(caminho_files & "\Imagens\" & codigo & "a.jpg")
+            If anterior IsNot Nothing Then anterior.Dispose()
             Dim fd As Object
             Dim fs As Object
             Dim arquivo As Object
@@ -103,7 +105,9 @@ Public Class junc2
             fileReader.Close()
         End If
         If CheckBox2.Checked = True Then
+            Dim anterior As Image = PictureBox1.Image
             PictureBox1.Image = Image.FromFile(caminho_files & "\Imagens\" & codigo & "a.jpg")
+            If anterior IsNot Nothing Then anterior.Dispose()
             Dim fd As Object
             Dim fs As Object
             Dim arquivo As Object
@@ -149,7 +153,9 @@ Public Class junc2
             fileReader.Close()
         End If
         If CheckBox3.Checked = True Then
+            Dim anterior As Image = PictureBox1.Image
             PictureBox1.Image = Image.FromFile(caminho_files & "\Imagens\" & codigo & "a.jpg")
+            If anterior IsNot Nothing Then anterior.Dispose()
             Dim fd As Object
             Dim fs As Object
             Dim arquivo As Object
@@ -195,7 +201,9 @@ Public Class junc2
             fileReader.Close()
         End If
         If CheckBox4.Checked = True Then
+            Dim anterior As Image = PictureBox1.Image
             PictureBox1.Image = Image.FromFile(caminho_files & "\Imagens\" & codigo & "a.jpg")
+            If anterior IsNot Nothing Then anterior.Dispose()
             Dim fd As Object
             Dim fs As Object
             Dim arquivo As Object
@@ -290,7 +298,7 @@ Public Class junc2
             .DisplayMember = "CODIGO"
             .ValueMember = "CODIGO"
         End With
-        cod2.SelectedIndex = 0
+        cod2.SelectedIndex = Math.Min(1, cod2.Items.Count - 1)
         codigo2 = cod2.Text
         CheckBox2.Text = codigo2 & "-" & descr.Text
 
@@ -299,7 +307,7 @@ Public Class junc2
             .DisplayMember = "CODIGO"
             .ValueMember = "CODIGO"
         End With
-        cod3.SelectedIndex = 0
+        cod3.SelectedIndex = Math.Min(2, cod3.Items.Count - 1)
         codigo3 = cod3.Text
         CheckBox3.Text = codigo3 & "-" & descr.Text
 
@@ -308,7 +316,7 @@ Public Class junc2
             .DisplayMember = "CODIGO"
             .ValueMember = "CODIGO"
         End With
-        cod4.SelectedIndex = 0
+        cod4.SelectedIndex = Math.Min(3, cod4.Items.Count - 1)
         codigo4 = cod4.Text
         CheckBox4.Text = codigo4 & "-" & descr.Text
 
