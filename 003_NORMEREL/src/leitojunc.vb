@@ -50,7 +50,7 @@ Public Class leitojunc
         With larg
             ' larg and ListBox2 share this DefaultView and therefore one position. Moving larg
             ' also moves ListBox2, so Label2 shows the TITULO of the row chosen in larg at this
-            ' point. The later larg reselection does not refresh Label2.
+            ' point. The later larg reselection refreshes Label2 as well.
             .DataSource = ds.Tables("leitosconlist").DefaultView
             .DisplayMember = "medidas"
             .ValueMember = "medidas"
@@ -309,6 +309,7 @@ Public Class leitojunc
                 End If
             Next
             larg.SelectedIndex = r2
+            Label2.Text = ListBox2.Text
         Else
             larg.SelectedIndex = 0
         End If
