@@ -143,11 +143,12 @@ Public Class leitolarg
         End With
         compara1.SelectedIndex = 0
         Dim acc As Integer
+        Dim montIdx As Integer = montagem.SelectedIndex
         If String.IsNullOrEmpty(compara1.Text) = False Then
             Dim item1 As String = compara1.Text
             ' Every step of this loop fires acab_SelectedIndexChanged, which sets montagem back to
             ' index 0 and enables or disables it, so the montagem default chosen above is
-            ' overwritten here.
+            ' restored after this block.
             Dim cont As Integer = acab.Items.Count
             Dim ok As Integer
             For acc = 0 To cont - 1 ' seleciona todos os itens da lista um a um
@@ -159,6 +160,7 @@ Public Class leitolarg
         Else
             acab.SelectedIndex = 0
         End If
+        montagem.SelectedIndex = montIdx
         With compara2
             .DataSource = ds5.Tables("Padrao").DefaultView
             .DisplayMember = "largura"
@@ -221,12 +223,32 @@ Public Class leitolarg
             tpleito.SelectedIndex = 0
         End If
 
+        With compara3
+            .DataSource = ds5.Tables("Padrao").DefaultView
+            .DisplayMember = "aba"
+            .ValueMember = "aba"
+        End With
+        compara3.SelectedIndex = 0
+        If String.IsNullOrEmpty(compara3.Text) = False Then
+            Dim item1 As String = compara3.Text
+            Dim cont As Integer = aba.Items.Count
+            Dim ok As Integer
+            For d = 0 To cont - 1 ' seleciona todos os itens da lista um a um
+                aba.SelectedIndex = d
+                Dim item2 As String = aba.Text
+                If item2 = item1 Then ok = d
+            Next
+            aba.SelectedIndex = ok
+        Else
+            aba.SelectedIndex = 0
+        End If
+
         Dim vSQL As String, conn2 As SqlCeConnection, strCon As String
         strCon = "data source=" & Application.StartupPath & "\LORMETRA.SDF"
         conn2 = New SqlCeConnection(strCon)
         ' The chapa list is filtered by the current tpleito and aba, so this query must stay after
-        ' the tpleito default is restored. aba still holds what tpleito_SelectedIndexChanged
-        ' bound, because the saved aba default is only applied further down.
+        ' the tpleito and aba defaults are restored. aba already holds the saved aba default
+        ' applied just above.
         vSQL = "Select CHAPA,SEQ from chapas_leitos where LEITO=@leito and H=@h order by SEQ"
         Dim ds2 As New DataSet
         Dim da2 As New SqlCeDataAdapter(vSQL.ToString, conn2)
@@ -283,25 +305,6 @@ Public Class leitolarg
             raio.SelectedIndex = ok
         Else
             raio.SelectedIndex = 0
-        End If
-        With compara3
-            .DataSource = ds5.Tables("Padrao").DefaultView
-            .DisplayMember = "aba"
-            .ValueMember = "aba"
-        End With
-        compara3.SelectedIndex = 0
-        If String.IsNullOrEmpty(compara3.Text) = False Then
-            Dim item1 As String = compara3.Text
-            Dim cont As Integer = aba.Items.Count
-            Dim ok As Integer
-            For d = 0 To cont - 1 ' seleciona todos os itens da lista um a um
-                aba.SelectedIndex = d
-                Dim item2 As String = aba.Text
-                If item2 = item1 Then ok = d
-            Next
-            aba.SelectedIndex = ok
-        Else
-            aba.SelectedIndex = 0
         End If
 
         ' This is checked only at load. A later change of acab enables montagem again according to
@@ -394,6 +397,7 @@ Public Class leitolarg
         cmd4.Parameters.AddWithValue("@raio", raio.Text)
         If conn5.State = ConnectionState.Closed Then conn5.Open()
         cmd4.ExecuteNonQuery()
+        conn5.Close()
         Me.Close()
     End Sub
 
