@@ -134,6 +134,7 @@ Public Class leitolarg2
         ' restore loops also run acab_SelectedIndexChanged, tipoaba_SelectedIndexChanged and
         ' tpleito_SelectedIndexChanged. If no item matches, cont4 stays 0 and the first item is
         ' chosen. If items repeat, the last match wins.
+        Dim montagemIdx As Integer = 0
         compara5.SelectedIndex = 0
         If Not String.IsNullOrEmpty(compara5.Text) Then
             Dim xx11 = compara5.Text
@@ -149,6 +150,7 @@ Public Class leitolarg2
 
             Next
             montagem.SelectedIndex = cont4
+            montagemIdx = cont4
         Else
             montagem.SelectedIndex = 0
         End If
@@ -177,6 +179,8 @@ Public Class leitolarg2
         Else
             acab.SelectedIndex = 0
         End If
+
+        montagem.SelectedIndex = montagemIdx
 
         With compara2
             .DataSource = ds5.Tables("Padrao").DefaultView
@@ -459,6 +463,7 @@ Public Class leitolarg2
         ' State 0 is ConnectionState.Closed.
         If dbcon.State = 0 Then dbcon.Open()
         cmdCOND.ExecuteNonQuery()
+        dbcon.Close()
 
         Me.Close()
     End Sub
@@ -485,11 +490,13 @@ Public Class leitolarg2
             objReader3.Close()
         End If
 
+        Dim anterior As Image = Me.PictureBox2.Image
         If tipoaba.Text = "Interna" Then
             Me.PictureBox2.Image = Image.FromFile(caminho_files & "Imagens\int.jpg")
         Else
             Me.PictureBox2.Image = Image.FromFile(caminho_files & "Imagens\ext.jpg")
         End If
+        If anterior IsNot Nothing Then anterior.Dispose()
     End Sub
     ''' <summary>
     ''' Refills the flange heights for the selected tray type from leitoaba, one row per POS/ABA
