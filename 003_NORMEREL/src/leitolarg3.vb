@@ -85,7 +85,9 @@ Public Class leitolarg3
         End If
 
 
-        PictureBox1.Image = Image.FromFile(caminho_files + "\Imagens\" & codigo & "a.jpg")
+        If caminho_files IsNot Nothing Then
+            PictureBox1.Image = Image.FromFile(caminho_files + "\Imagens\" & codigo & "a.jpg")
+        End If
 
         'BUSCA A DESCRIÇÃO DO PRODUTO 
         strconnection = "data source=" + Application.StartupPath + "\LORMETRA.SDF"
@@ -111,7 +113,9 @@ Public Class leitolarg3
         listbox = Nothing
         ' ListBox1 is hidden and only carries the query result. Descr shows the first description
         ' returned.
-        ListBox1.SelectedIndex = 0
+        If ListBox1.Items.Count > 0 Then
+            ListBox1.SelectedIndex = 0
+        End If
         Descr.Text = ListBox1.Text
 
         'Busca o combo de tipo de leito
@@ -408,6 +412,8 @@ Public Class leitolarg3
             conexao.Open()
         End If
         comando.ExecuteNonQuery()
+        conexao.Close()
+        conexao.Dispose()
 
         '**********************************************************************************************
 
@@ -444,11 +450,14 @@ Public Class leitolarg3
 
 
         ' Any text other than "Interna", including an empty one, shows the external image.
+        If caminho_files Is Nothing Then Return
+        Dim imagemAnterior As Image = PictureBox2.Image
         If tipoaba.Text = "Interna" Then
             PictureBox2.Image = Image.FromFile(caminho_files & "Imagens\int.jpg")
         Else
             PictureBox2.Image = Image.FromFile(caminho_files & "Imagens\ext.jpg")
         End If
+        If imagemAnterior IsNot Nothing Then imagemAnterior.Dispose()
 
 
     End Sub
