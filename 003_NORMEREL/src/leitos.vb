@@ -604,6 +604,7 @@ Public Class leitos
             conexao1.Open()
         End If
         comando1.ExecuteNonQuery()
+        conexao1.Close()
 
         Me.Close()
     End Sub
@@ -625,11 +626,13 @@ Public Class leitos
             S_Reader.Close()
         End If
         ' caminho_files is the second line of normerel.ini.
+        Dim imagemAnterior As Image = PictureBox2.Image
         If tipoaba.Text = "Interna" Then
             PictureBox2.Image = Image.FromFile(caminho_files & "Imagens\int.jpg")
         Else
             PictureBox2.Image = Image.FromFile(caminho_files & "Imagens\ext.jpg")
         End If
+        If imagemAnterior IsNot Nothing Then imagemAnterior.Dispose()
         Select Case tipoaba.Text
             Case "Externa"
                 ' Each flange type offers its own cover list. The list is rebuilt and reset to its
