@@ -131,7 +131,11 @@ Public Class luminaria
 
         ' For example, cod "DP042" loads "<second ini line>\Imagens\DP042a.jpg". If the ini file
         ' is absent, caminho_files keeps its earlier value.
-        PictureBox1.Image = Image.FromFile(caminho_files & "\Imagens\" & cod & "a.jpg")
+        If Not String.IsNullOrEmpty(caminho_files) Then
+            Dim anterior As Image = PictureBox1.Image
+            PictureBox1.Image = Image.FromFile(caminho_files & "\Imagens\" & cod & "a.jpg")
+            If anterior IsNot Nothing Then anterior.Dispose()
+        End If
     End Sub
 
 End Class
