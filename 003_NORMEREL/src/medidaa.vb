@@ -228,6 +228,8 @@ Public Class medidaa
         cmd.Parameters.AddWithValue("@acab", acab.Text)
         If cn.State = ConnectionState.Closed Then cn.Open()
         cmd.ExecuteNonQuery()
+        cmd.Dispose()
+        cn.Dispose()
         Me.Close()
     End Sub
 End Class
