@@ -31,6 +31,7 @@ Public Class painel
         detalhe.Items.Add("2,20x0,80x0,60")
         detalhe.Items.Add("1,00x0,60x0,25")
         detalhe.Items.Add("0,60x0,40x0,20")
+        detalhe.DropDownStyle = ComboBoxStyle.DropDownList
         detalhe.SelectedIndex = 0
     End Sub
 
