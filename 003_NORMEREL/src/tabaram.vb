@@ -82,8 +82,8 @@ Public Class tabaram
         Dim ds2 As DataSet
         Dim sql2 As String
 
-        ' Both values are passed as the combo text. The pair is expected to match a row, since
-        ' index 0 is selected below.
+        ' Both values are passed as the combo text. Index 0 is selected below only when the pair
+        ' matches a row.
         sql2 = "Select ideal,maxima from tabaram where largura= @largura and distancia=@distancia"
         ds2 = New DataSet
 
@@ -98,7 +98,7 @@ Public Class tabaram
             .DisplayMember = "ideal"
             .ValueMember = "ideal"
         End With
-        Listcarga1.SelectedIndex = 0
+        If Listcarga1.Items.Count > 0 Then Listcarga1.SelectedIndex = 0
         carga.Text = Listcarga1.Text
 
         ' Both hidden lists bind the same DataView, so they share one position and ideal and
@@ -108,7 +108,7 @@ Public Class tabaram
             .DisplayMember = "maxima"
             .ValueMember = "maxima"
         End With
-        Listcarga2.SelectedIndex = 0
+        If Listcarga2.Items.Count > 0 Then Listcarga2.SelectedIndex = 0
         ' carga stays hidden, so only the maxima value in carga2 is shown.
         carga2.Text = Listcarga2.Text
 
@@ -176,7 +176,7 @@ Public Class tabaram
             .DisplayMember = "ideal"
             .ValueMember = "ideal"
         End With
-        Listcarga1.SelectedIndex = 0
+        If Listcarga1.Items.Count > 0 Then Listcarga1.SelectedIndex = 0
         carga.Text = Listcarga1.Text
 
         With Listcarga2
@@ -184,7 +184,7 @@ Public Class tabaram
             .DisplayMember = "maxima"
             .ValueMember = "maxima"
         End With
-        Listcarga2.SelectedIndex = 0
+        If Listcarga2.Items.Count > 0 Then Listcarga2.SelectedIndex = 0
         carga2.Text = Listcarga2.Text
 
     End Sub
