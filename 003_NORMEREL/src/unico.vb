@@ -29,7 +29,9 @@ Public Class unico
             arquivo.Close()
         End If
 
-        PictureBox1.Image = Image.FromFile(caminho_files & "\Imagens\" & codigo & "a.jpg")
+        If System.IO.File.Exists(caminho_files & "\Imagens\" & codigo & "a.jpg") Then
+            PictureBox1.Image = Image.FromFile(caminho_files & "\Imagens\" & codigo & "a.jpg")
+        End If
 
         Dim conexao_normerel As String
         conexao_normerel = "data source=" & (Application.StartupPath) & "\LORMETRA.SDF"
@@ -50,7 +52,7 @@ Public Class unico
             .DisplayMember = "DESCR"
             .ValueMember = "DESCR"
         End With
-        ListBox1.SelectedIndex = 0
+        If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = 0
         Descr.Text = ListBox1.Text
 
         Dim conexao_normerel_mi1 As String
@@ -72,7 +74,7 @@ Public Class unico
             .DisplayMember = "CHAPA"
             .ValueMember = "CHAPA"
         End With
-        chapa.SelectedIndex = 0
+        If chapa.Items.Count > 0 Then chapa.SelectedIndex = 0
         acab.SelectedIndex = 0
 
         Dim conexao_normerel_2_20 = "data source=" & (Application.StartupPath) & "\LORMETRA.SDF"
@@ -105,10 +107,10 @@ Public Class unico
                     posicao = variavel
                 End If
             Next
-            chapa.SelectedIndex = posicao
+            If chapa.Items.Count > 0 Then chapa.SelectedIndex = posicao
         Else
 
-            chapa.SelectedIndex = 0
+            If chapa.Items.Count > 0 Then chapa.SelectedIndex = 0
 
         End If
 
@@ -172,6 +174,7 @@ Public Class unico
             conec_bd.Open()
         End If
         cmd.ExecuteNonQuery()
+        conec_bd.Close()
         'recebe codigo perfilado
         DIRETORIO2 = My.Application.Info.DirectoryPath & "\resp2.dpc"
         objFSO = CreateObject("Scripting.FileSystemObject")
