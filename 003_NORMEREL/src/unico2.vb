@@ -35,7 +35,9 @@ Public Class unico2
         End If
 
         ' For codigo "123" this loads caminho_files\Imagens\123a.jpg.
-        Me.PictureBox1.Image = Image.FromFile(caminho_files & "\Imagens\" & codigo & "a.jpg")
+        Using img As Image = Image.FromFile(caminho_files & "\Imagens\" & codigo & "a.jpg")
+            Me.PictureBox1.Image = New Bitmap(img)
+        End Using
 
         '*****************Descricao da Peça********************
 
@@ -166,6 +168,9 @@ Public Class unico2
             sco.Open()
         End If
         sqlEdita.ExecuteNonQuery()
+        sqlEdita.Dispose()
+        sco.Close()
+        sco.Dispose()
 
         'Resposta a NormeRel
         Dim caminho_file, pasta_arq As Object
@@ -190,5 +195,11 @@ Public Class unico2
         resp.Close()
 
         Me.Close()
+    End Sub
+
+    Private Sub unico2_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If Me.PictureBox1.Image IsNot Nothing Then
+            Me.PictureBox1.Image.Dispose()
+        End If
     End Sub
 End Class
