@@ -155,6 +155,7 @@ Public Class unico3
         If conn.State = ConnectionState.Closed Then conn.Open()
 
         com.ExecuteNonQuery()
+        conn.Close()
 
         Dim fs, fs2, a, b
         Dim caminho_resposta, caminho_resposta2
