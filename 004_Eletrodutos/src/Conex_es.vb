@@ -30,9 +30,11 @@ Public Class Conexões
         End If
         Dim Figura As String
         Figura = Application.StartupPath & "\IMAGENS\SELECT\" & codigo & "a.jpg"
-        ' Image.FromFile keeps the image file locked until the image is disposed, and throws if no
-        ' file exists for this code.
-        PictureBox1.Image = Image.FromFile(Figura)
+        ' Image.FromFile keeps the image file locked until the image is disposed at close. A code
+        ' without a picture shows none.
+        If System.IO.File.Exists(Figura) Then
+            PictureBox1.Image = Image.FromFile(Figura)
+        End If
 
         LbMedida1.Items.Clear()
 
@@ -198,5 +200,12 @@ Public Class Conexões
         objTextFile.WriteLine("1")
         objTextFile.Close()
         Me.Close()
+    End Sub
+
+    Private Sub Conexões_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+        If PictureBox1.Image IsNot Nothing Then
+            PictureBox1.Image.Dispose()
+            PictureBox1.Image = Nothing
+        End If
     End Sub
 End Class
