@@ -73,7 +73,7 @@ Public Class ConexõesCaixas
 
         f.WriteLine(LbMedida1.Text)
         f.WriteLine(CbTipo.Text)
-        f.WriteLine(CbTampa.Text)
+        f.WriteLine(finalMedidas)
 
         f.Close()
 
