@@ -31,7 +31,8 @@ Public Class eletrocalha
     Dim qtde As Integer
     Dim perfura As Integer
     ''' <summary>
-    ''' "1" or "0", set only by CheckBox2_CheckedChanged. Nothing until the box changes state.
+    ''' "1" or "0", set only by CheckBox2_CheckedChanged. Nothing until the box changes state;
+    ''' the update takes tampa from CheckBox2.Checked.
     ''' </summary>
     Dim resptampa As String
 
@@ -710,9 +711,7 @@ Public Class eletrocalha
         cmd.Parameters.AddWithValue("@largura", larg.Text)
         cmd.Parameters.AddWithValue("@aba", aba.Text)
         cmd.Parameters.AddWithValue("@perfurado", CStr(perfura))
-        ' While CheckBox2 has never changed state, resptampa is Nothing and an empty string is
-        ' stored.
-        cmd.Parameters.AddWithValue("@tampa", If(resptampa, ""))
+        cmd.Parameters.AddWithValue("@tampa", If(CheckBox2.Checked, "1", "0"))
         cmd.Parameters.AddWithValue("@tipotampa", tampa.Text)
         If connection.State = ConnectionState.Closed Then
             connection.Open()
