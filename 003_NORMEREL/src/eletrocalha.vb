@@ -717,6 +717,7 @@ Public Class eletrocalha
             connection.Open()
         End If
         cmd.ExecuteNonQuery()
+        connection.Close()
 
         '#############################################
         'pullar para o proximo formulario

@@ -360,6 +360,7 @@ Public Class leitolarg4
         cmd.Parameters.AddWithValue("@tipoaba", tipoaba.Text)
         If conn.State = ConnectionState.Closed Then conn.Open()
         cmd.ExecuteNonQuery()
+        conn.Close()
 
         Me.Close()
 

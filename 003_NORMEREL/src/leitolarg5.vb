@@ -258,6 +258,7 @@ Public Class leitolarg5
             conn2.Open()
         End If
         cmd2.ExecuteNonQuery()
+        conn2.Close()
         Me.Close()
     End Sub
 
