@@ -43,8 +43,10 @@ Public Class EletroCalhas
             .DataSource = ds.Tables("eletrocalhas").DefaultView
         End With
 
-        ' Setting index 0 throws if the query returned no widths for this type.
-        CbLargura.SelectedIndex = 0
+        ' Without config.dpc the query returns no widths, and the lists stay empty.
+        If CbLargura.Items.Count > 0 Then
+            CbLargura.SelectedIndex = 0
+        End If
 
 
     End Sub

@@ -29,8 +29,7 @@ Public Class Geral
 
     ''' <summary>
     ''' Fills the side-rail list for the chosen ladder type and width, then selects the first entry
-    ''' so the load values below refresh. This assumes the query returns at least one row, because
-    ''' index 0 on an empty list throws.
+    ''' so the load values below refresh. A type without that width leaves the list empty.
     ''' </summary>
     Private Sub CbLargura_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LeitosCbLargura.SelectedIndexChanged
         Dim ConnS As String
@@ -53,7 +52,9 @@ Public Class Geral
             .ValueMember = "longarina"
             .DataSource = (Ds.Tables("leitos").DefaultView)
         End With
-        LeitosCbLongarina.SelectedIndex = 0
+        If LeitosCbLongarina.Items.Count > 0 Then
+            LeitosCbLongarina.SelectedIndex = 0
+        End If
     End Sub
 
     ''' <summary>

@@ -69,11 +69,13 @@ Public Class Perfilados
             .DataSource = dtset.Tables("perfilados").DefaultView
         End With
 
-        ' Throws when the query returns no sizes for this type. Selecting here fills CbChapa
-        ' through CbMedidas_SelectedIndexChanged, so it must come before the next line.
-        CbMedidas.SelectedIndex = 0
+        ' Without config.dpc the query returns no sizes, and the lists stay empty. Selecting here
+        ' fills CbChapa through CbMedidas_SelectedIndexChanged, so it must come before the next line.
+        If CbMedidas.Items.Count > 0 Then
+            CbMedidas.SelectedIndex = 0
 
-        CbChapa.SelectedIndex = 0
+            CbChapa.SelectedIndex = 0
+        End If
     End Sub
 
     Private Sub CbMedidas_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CbMedidas.SelectedIndexChanged
