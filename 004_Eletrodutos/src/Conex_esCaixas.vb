@@ -17,10 +17,12 @@ Public Class ConexõesCaixas
             aRead.Close()
         End If
 
-        ' Without CONFIG.dpc, codigo stays Nothing and the path ends in "\a.jpg"; FromFile throws
-        ' if the image is missing.
+        ' Without CONFIG.dpc, codigo stays Nothing and the path ends in "\a.jpg"; a code without a
+        ' picture shows none.
         Dim imagem As String = Application.StartupPath & "\IMAGENS\SELECT\" & codigo & "a.jpg"
-        PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
+        If File.Exists(imagem) Then
+            PictureBox1.Image = System.Drawing.Image.FromFile(imagem)
+        End If
 
         '-------------------------------------------------------------------------------
         'MEDIDAS
@@ -134,5 +136,12 @@ Public Class ConexõesCaixas
 
         Close()
 
+    End Sub
+
+    Private Sub ConexõesCaixas_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+        If PictureBox1.Image IsNot Nothing Then
+            PictureBox1.Image.Dispose()
+            PictureBox1.Image = Nothing
+        End If
     End Sub
 End Class
