@@ -54,6 +54,7 @@ Public Class AcessoriosTests
     Public Sub CantoneiraAnswersWidthThicknessOfThatWidthAndProjectLength()
         Run(New NORMEREL.Form1, "cantoneira", "DP600",
             Sub(s)
+                Assert.Equal({"3/16""", "1/4"""}, Find(Of ListBox)(s, "ListBox2").Items.Cast(Of String)())
                 Find(Of ListBox)(s, "ListBox1").SelectedIndex = 3
                 Find(Of ListBox)(s, "ListBox2").SelectedIndex = 2
                 Find(Of CheckBox)(s, "CheckBox1").Checked = True
@@ -83,6 +84,23 @@ Public Class AcessoriosTests
         Assert.Equal({"OK"}, Answer("resp.dpc"))
         Assert.Equal({"0"}, Answer("cancela.cfg"))
         Assert.Equal({"1"}, Answer("pause.cfg"))
+    End Sub
+
+    ' The second box offers the second piece of the list (junc shows it when CheckBox1 is cleared).
+    <Theory>
+    <InlineData("junc", "CheckBox1", False)>
+    <InlineData("junc2", "CheckBox2", True)>
+    Public Sub JuncSecondBoxAnswersTheSecondPiece(screen As String, box As String, check As Boolean)
+        LeaveJunction("50", "ELETROCALHA")
+        Dim caption As String = Nothing
+        Run(New NORMEREL.Form1, screen, "DP740",
+            Sub(s)
+                caption = Find(Of CheckBox)(s, "CheckBox2").Text
+                Find(Of CheckBox)(s, box).Checked = check
+                Press(s, "Button1")
+            End Sub)
+        Assert.Equal("DP741-Tala de junção articulada", caption)
+        Assert.Equal({"DP741"}, Answer("resp2.dpc"))
     End Sub
 
     <Theory>
@@ -131,6 +149,20 @@ Public Class AcessoriosTests
         Assert.Equal({"OK"}, Answer("resp.dpc"))
         Assert.Equal({"0"}, Answer("cancela.cfg"))
         Assert.Equal({"1"}, Answer("pause.cfg"))
+    End Sub
+
+    <Fact>
+    Public Sub MaofrancesaShowsTheArrowOfTheSavedLength()
+        FreshData()
+        Sql("update Padrao set largura='400' where tipopeça='leito'")
+        Dim shown As String() = Nothing
+        Run(New NORMEREL.Form1, "maofrancesa", "DP748",
+            Sub(s)
+                shown = {Find(Of ComboBox)(s, "aba").Text, Find(Of TextBox)(s, "flexa").Text}
+                s.Close()
+            End Sub)
+        FreshData()
+        Assert.Equal({"400", "95"}, shown)
     End Sub
 
     <Fact>

@@ -157,6 +157,16 @@ Public Class EletrocalhaTests
             End Sub)
     End Sub
 
+    ' A saved 0 leaves the box as the designer has it; OK stores it back as 0.
+    <Theory>
+    <InlineData("eletrocalha", "DP700", "tampa")>
+    <InlineData("eletrolarg", "DP753", "perfurado")>
+    Public Sub OkStoresAnUncheckedBoxAsZero(screen As String, code As String, column As String)
+        Sql("update Padrao set " & column & "='0' where tipopeça='eletrocalha'")
+        Run(New NORMEREL.Form1, screen, code, Sub(s) Press(s, "Button1"))
+        Assert.Equal({"0"}, Sql("select " & column & " from Padrao where tipopeça='eletrocalha'"))
+    End Sub
+
     ' DP755 asks for the angle; DP745 offers widths up to 400 only.
     <Fact>
     Public Sub EletrolargAnswersTheAngleOfTheAdjustableBend()

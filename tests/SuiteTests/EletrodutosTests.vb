@@ -85,7 +85,7 @@ Public Class EletrodutosTests
             End Sub)
         Assert.False(cover)
         Assert.Equal({"3/4"}, Items(s, "LbMedida1"))
-        Assert.Equal({"3/4", "Caixa de derivação em AL. rosca NPT"}, Answer("resposta.cfg").Take(2))
+        Assert.Equal({"3/4", "Caixa de derivação em AL. rosca NPT", "Cega"}, Answer("resposta.cfg"))
     End Sub
 
 End Class

@@ -156,6 +156,21 @@ Public Class LeitosTests
         Assert.False(radius)
     End Sub
 
+    ' The finish is restored after the assembly, and the saved assembly stays.
+    <Theory>
+    <InlineData("leitolarg", "DP831")>
+    <InlineData("leitolarg2", "DP832")>
+    Public Sub LeitolargKeepsTheSavedAssembly(screen As String, code As String)
+        Sql("update Padrao set acabamento=@p0, perfurado='Cravado' where tipopeça='leito'", PZ)
+        Dim shown As String = Nothing
+        Run(New NORMEREL.Form1, screen, code,
+            Sub(s)
+                shown = Txt(s, "montagem")
+                s.Close()
+            End Sub)
+        Assert.Equal("Cravado", shown)
+    End Sub
+
     <Fact>
     Public Sub Leitolarg2OkAnswersBothWidthsAndStoresTheSecond()
         Dim shown As String() = Nothing

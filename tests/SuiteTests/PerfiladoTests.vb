@@ -52,6 +52,13 @@ Public Class PerfiladoTests
         Assert.Equal({"0"}, Sql("select tampa from Padrao where tipopeça='perfilado'"))
     End Sub
 
+    <Fact>
+    Public Sub OkStoresAnUncheckedCoverAsZero()
+        Sql("update Padrao set tampa='0' where tipopeça='perfilado'")
+        Open("perfilado", "DP502", Sub(s) Press(s, "Button1"))
+        Assert.Equal({"0"}, Sql("select tampa from Padrao where tipopeça='perfilado'"))
+    End Sub
+
     <Theory>
     <InlineData("perfilado", "DP502")>
     <InlineData("aramado", "DP900")>
