@@ -13,7 +13,6 @@ Public Class perfilado
     Dim conn As New SqlCeConnection
     Dim codigo, caminho_support, caminho_files As String
     Dim qtde As Integer
-    Dim resptampa As String
 
     Private Sub perfilado_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -332,8 +331,7 @@ Public Class perfilado
 
         Dim line3 As String = tampacheck.Text
 
-        ' Values other than "0" or "1" leave CheckBox2 unchecked and the cover list enabled. A
-        ' change to Checked runs CheckBox2_CheckedChanged, which sets resptampa.
+        ' Values other than "0" or "1" leave CheckBox2 unchecked and the cover list enabled.
         If line3 = "0" Then
             CheckBox2.Checked = False
             tampa.Enabled = False
@@ -519,16 +517,14 @@ Public Class perfilado
     End Sub
 
     ''' <summary>
-    ''' resptampa mirrors CheckBox2 as "1" or "0".
+    ''' The cover list is enabled only while CheckBox2 is checked.
     ''' </summary>
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
 
         If CheckBox2.Checked = True Then
             tampa.Enabled = True
-            resptampa = "1"
         Else
             tampa.Enabled = False
-            resptampa = "0"
         End If
 
     End Sub

@@ -30,11 +30,6 @@ Public Class eletrocalha
     Dim caminho_files As String
     Dim qtde As Integer
     Dim perfura As Integer
-    ''' <summary>
-    ''' "1" or "0", set only by CheckBox2_CheckedChanged. Nothing until the box changes state;
-    ''' the update takes tampa from CheckBox2.Checked.
-    ''' </summary>
-    Dim resptampa As String
 
 
 
@@ -69,19 +64,16 @@ Public Class eletrocalha
     End Sub
 
     ''' <summary>
-    ''' Keeps the cover combo enabled only while a cover is wanted, and records that choice for the
-    ''' Padrao update.
+    ''' Keeps the cover combo enabled only while a cover is wanted.
     ''' </summary>
     Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox2.CheckedChanged
 
         If CheckBox2.Checked = True Then
             tampa.Enabled = True
-            resptampa = "1"
         End If
 
         If CheckBox2.Checked = False Then
             tampa.Enabled = False
-            resptampa = "0"
         End If
 
 

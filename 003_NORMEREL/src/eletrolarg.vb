@@ -11,11 +11,6 @@ Public Class eletrolarg
     Dim caminho_files As String
     Dim qtde As Integer
     Dim tpaba As String
-    ''' <summary>
-    ''' Holds "0" or "1", but only after CheckBox1_CheckedChanged has run. Until the box changes
-    ''' state it stays Nothing; the update takes perfurado from CheckBox1.Checked.
-    ''' </summary>
-    Dim respcheck As String
 
     Private Sub eletrolarg_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim textoCompara As String
@@ -367,15 +362,6 @@ Public Class eletrolarg
         conn.Dispose()
         Me.Close()
 
-    End Sub
-
-    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
-        Select Case CheckBox1.Checked
-            Case False
-                respcheck = "0"
-            Case True
-                respcheck = "1"
-        End Select
     End Sub
 
 
