@@ -460,8 +460,7 @@ Public Class leitolarg2
         cmdCOND.Parameters.AddWithValue("@tipoaba", tipoaba.Text)
         cmdCOND.Parameters.AddWithValue("@raio", raio.Text)
         cmdCOND.Parameters.AddWithValue("@largura2", larg2.Text)
-        ' State 0 is ConnectionState.Closed.
-        If dbcon.State = 0 Then dbcon.Open()
+        If dbcon.State = ConnectionState.Closed Then dbcon.Open()
         cmdCOND.ExecuteNonQuery()
         dbcon.Close()
 
