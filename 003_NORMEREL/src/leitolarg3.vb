@@ -30,9 +30,8 @@ Public Class leitolarg3
         End If
 
         ' codigo holds the first line of CONFIG.dpc, or stays Nothing when the file is absent.
-        ' CStr turns Nothing into "", so no branch below matches and the designer's width list is
-        ' kept.
-        If CStr(codigo) = "DP844" Then
+        ' Nothing compares as "", so no branch below matches and the designer's width list is kept.
+        If codigo = "DP844" Then
             Label2.Text = "Longarina"
 
             larg.Items.Clear()
