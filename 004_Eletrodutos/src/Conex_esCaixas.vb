@@ -57,10 +57,10 @@ Public Class ConexõesCaixas
 
         Dim fso, f
 
-        Dim finalMedidas As String = CbTampa.Text
+        Dim finalTampa As String = CbTampa.Text
 
-        If finalMedidas = "Tampa Cega" Then
-            finalMedidas = "Cega"
+        If finalTampa = "Tampa Cega" Then
+            finalTampa = "Cega"
         End If
 
         '----------------CRIAR CONFIG------------
@@ -75,7 +75,7 @@ Public Class ConexõesCaixas
 
         f.WriteLine(LbMedida1.Text)
         f.WriteLine(CbTipo.Text)
-        f.WriteLine(finalMedidas)
+        f.WriteLine(finalTampa)
 
         f.Close()
 
