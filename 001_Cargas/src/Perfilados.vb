@@ -69,11 +69,13 @@ Public Class Perfilados
             .DataSource = dtset.Tables("perfilados").DefaultView
         End With
 
-        ' Throws when the query returns no sizes for this type. Selecting here fills CbChapa
-        ' through CbMedidas_SelectedIndexChanged, so it must come before the next line.
-        CbMedidas.SelectedIndex = 0
+        ' Without config.dpc the query returns no sizes, and the lists stay empty. Selecting here
+        ' fills CbChapa through CbMedidas_SelectedIndexChanged, so it must come before the next line.
+        If CbMedidas.Items.Count > 0 Then
+            CbMedidas.SelectedIndex = 0
 
-        CbChapa.SelectedIndex = 0
+            CbChapa.SelectedIndex = 0
+        End If
     End Sub
 
     Private Sub CbMedidas_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CbMedidas.SelectedIndexChanged
@@ -106,7 +108,7 @@ Public Class Perfilados
         ' Adding a second binding to the same property throws, so the old binding is removed first
         ' on every size change.
         LbDescr.DataBindings.Clear()
-        LbDescr.DataBindings.Add("Text", dtset, "perfilados.descr")
+        LbDescr.DataBindings.Add("Text", dtset.Tables("perfilados").DefaultView, "descr")
     End Sub
 
     Private Sub CbChapa_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CbChapa.SelectedIndexChanged

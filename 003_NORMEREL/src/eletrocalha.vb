@@ -30,10 +30,6 @@ Public Class eletrocalha
     Dim caminho_files As String
     Dim qtde As Integer
     Dim perfura As Integer
-    ''' <summary>
-    ''' "1" or "0", set only by CheckBox2_CheckedChanged. Nothing until the box changes state.
-    ''' </summary>
-    Dim resptampa As String
 
 
 
@@ -68,19 +64,16 @@ Public Class eletrocalha
     End Sub
 
     ''' <summary>
-    ''' Keeps the cover combo enabled only while a cover is wanted, and records that choice for the
-    ''' Padrao update.
+    ''' Keeps the cover combo enabled only while a cover is wanted.
     ''' </summary>
     Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox2.CheckedChanged
 
         If CheckBox2.Checked = True Then
             tampa.Enabled = True
-            resptampa = "1"
         End If
 
         If CheckBox2.Checked = False Then
             tampa.Enabled = False
-            resptampa = "0"
         End If
 
 
@@ -710,14 +703,13 @@ Public Class eletrocalha
         cmd.Parameters.AddWithValue("@largura", larg.Text)
         cmd.Parameters.AddWithValue("@aba", aba.Text)
         cmd.Parameters.AddWithValue("@perfurado", CStr(perfura))
-        ' While CheckBox2 has never changed state, resptampa is Nothing and an empty string is
-        ' stored.
-        cmd.Parameters.AddWithValue("@tampa", If(resptampa, ""))
+        cmd.Parameters.AddWithValue("@tampa", If(CheckBox2.Checked, "1", "0"))
         cmd.Parameters.AddWithValue("@tipotampa", tampa.Text)
         If connection.State = ConnectionState.Closed Then
             connection.Open()
         End If
         cmd.ExecuteNonQuery()
+        connection.Close()
 
         '#############################################
         'pullar para o proximo formulario
