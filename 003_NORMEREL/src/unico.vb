@@ -29,8 +29,9 @@ Public Class unico
             arquivo.Close()
         End If
 
-        If System.IO.File.Exists(caminho_files & "\Imagens\" & codigo & "a.jpg") Then
-            PictureBox1.Image = Image.FromFile(caminho_files & "\Imagens\" & codigo & "a.jpg")
+        Dim figura As String = caminho_files & "\Imagens\" & codigo & "a.jpg"
+        If System.IO.File.Exists(figura) Then
+            PictureBox1.Image = Image.FromFile(figura)
         End If
 
         Dim conexao_normerel As String
