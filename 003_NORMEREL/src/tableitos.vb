@@ -51,9 +51,10 @@ Public Class tableitos
             .DisplayMember = "DESCR"
             .ValueMember = "DESCR"
         End With
-        ' Index 0 needs at least one row; with no product for codigo this assignment throws and
-        ' the load stops before aba is filled.
-        ListBox1.SelectedIndex = 0
+        ' Without CONFIG.dpc, or for a code with no product, the lists stay empty.
+        If ListBox1.Items.Count > 0 Then
+            ListBox1.SelectedIndex = 0
+        End If
         descr.Text = ListBox1.Text
         Dim cmdStr As String
         Dim connString = "data source=" & System.Windows.Forms.Application.StartupPath & "\LORMETRA.SDF"
@@ -72,7 +73,9 @@ Public Class tableitos
         End With
         ' Setting index 0 fires aba_SelectedIndexChanged, which fills distancia, then largura,
         ' then carga in turn, so loading ends with every box on the first row of its level.
-        aba.SelectedIndex = 0
+        If aba.Items.Count > 0 Then
+            aba.SelectedIndex = 0
+        End If
     End Sub
 
     ''' <summary>

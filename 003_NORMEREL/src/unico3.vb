@@ -41,9 +41,10 @@ Public Class unico3
             .DisplayMember = "DESCR"
             .ValueMember = "DESCR"
         End With
-        ' There must be at least one product row for codigo, because index 0 on an empty list
-        ' throws.
-        ListBox1.SelectedIndex = 0
+        ' Without CONFIG.dpc, or for a code with no product, the list stays empty.
+        If ListBox1.Items.Count > 0 Then
+            ListBox1.SelectedIndex = 0
+        End If
 
         Descr.Text = ListBox1.Text
 

@@ -298,6 +298,14 @@ Public Class LeitosTests
         Assert.Equal({"0"}, Answer("cancela.cfg"))
         Assert.Equal({"1"}, Answer("pause.cfg"))
         Assert.Null(Answer("resp.dpc"))
+
+        ' A code with no product or table opens the screen with empty lists.
+        Run(New NORMEREL.Form1, "tableitos", "DP999", Sub(s)
+                                                        carga.Add(Combo(s, "aba").Items.Count.ToString())
+                                                        Press(s, "Button1")
+                                                    End Sub)
+        Assert.Equal("0", carga.Last())
+        Assert.Equal({"0"}, Answer("cancela.cfg"))
     End Sub
 
 End Class

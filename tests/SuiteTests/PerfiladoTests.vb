@@ -109,6 +109,15 @@ Public Class PerfiladoTests
     End Sub
 
     <Fact>
+    Public Sub Unico3OfACodeWithNoProductOpensWithAnEmptyDescription()
+        Open("unico3", "DP999", Sub(s)
+                                    Assert.Equal("", Find(Of Label)(s, "Descr").Text)
+                                    Press(s, "Button1")
+                                End Sub)
+        Assert.Equal({"OK"}, Answer("resp.dpc"))
+    End Sub
+
+    <Fact>
     Public Sub UnicoTalaOkAnswersTheChosenStringerOfTheLadderSplice()
         Sql("update Padrao set chapa='#18', acabamento='GF - Galvanizado à fogo' where tipopeça='perfilado'")
         Open("UnicoTala", "DP844",
