@@ -1,8 +1,8 @@
 Public Class Form2
     ''' <summary>
-    ''' Runs on every click, overwriting the user's current choices.
+    ''' Puts the Leitos tab's boxes on their defaults when the form opens.
     ''' </summary>
-    Private Sub TabPage3_Click(sender As Object, e As EventArgs) Handles TabPage3.Click
+    Private Sub TabPage3_Defaults(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Indices point into the designer item lists (larg 2 is "400"); reordering those lists
         ' changes these defaults.
         larg.SelectedIndex = 2

@@ -272,14 +272,21 @@ Public Class AcessoriosTests
         Assert.Equal({"1"}, Answer("pause.cfg"))
     End Sub
 
-    ' Form2 opens on the Leitos tab; OK and Cancelar close it.
+    ' Form2 opens on the Leitos tab with its defaults, keeps a choice when the page is clicked; OK
+    ' and Cancelar close it.
     <Theory>
     <InlineData("Button1")>
     <InlineData("Button2")>
     Public Sub Form2OpensOnLeitosAndClosesWithoutAnswers(button As String)
         Assert.NotNull(Run(New NORMEREL.Form1, "Form2", "DP900",
             Sub(s)
-                Assert.Equal("Leitos", Find(Of TabControl)(s, "TabControl1").SelectedTab.Text)
+                Dim page = Find(Of TabControl)(s, "TabControl1").SelectedTab
+                Assert.Equal("Leitos", page.Text)
+                Assert.Equal({"400", "100", "#18", "Externa", "GF - Galvanizado à fogo", "950 - Encaixe", "Soldado"},
+                             {"larg", "aba", "chapa", "tipoaba", "acab", "tampas", "montagem"}.Select(Function(n) Combo(s, n).Text))
+                Choose(s, "larg", "600")
+                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(page, {EventArgs.Empty})
+                Assert.Equal("600", Combo(s, "larg").Text)
                 Press(s, button)
             End Sub))
         Assert.Null(Answer("cancela.cfg"))
