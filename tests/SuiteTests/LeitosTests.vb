@@ -300,11 +300,12 @@ Public Class LeitosTests
         Assert.Null(Answer("resp.dpc"))
 
         ' A code with no product or table opens the screen with empty lists.
+        Dim abas As Integer = -1
         Run(New NORMEREL.Form1, "tableitos", "DP999", Sub(s)
-                                                        carga.Add(Combo(s, "aba").Items.Count.ToString())
+                                                        abas = Combo(s, "aba").Items.Count
                                                         Press(s, "Button1")
                                                     End Sub)
-        Assert.Equal("0", carga.Last())
+        Assert.Equal(0, abas)
         Assert.Equal({"0"}, Answer("cancela.cfg"))
     End Sub
 
